@@ -19,7 +19,7 @@ Partial Public Class SaleOthers
         st = "TAX INVOICE/BILL OF SUPPLY"
         li = st.Length
         ' Centres the title in 40 columns: 26 characters leave (40 - 26) / 2 = 7 leading spaces.
-        space = StrDup((40 - li) / 2, " ")
+        space = StrDup(CInt((40 - li) / 2), " ")
         'For adding space to text Heading
         TextToPrint = TextToPrint & space & st & Environment.NewLine
 
@@ -220,6 +220,7 @@ Partial Public Class SaleOthers
         End If
 
     End Sub
+    Dim iPos As Integer
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
             Dim aFont As New Font("Courier New", 8, FontStyle.Bold)

@@ -1,0 +1,3 @@
+Public Class Add_Item
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class BankAccHandle
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class BankBook
+    Inherits System.Windows.Forms.Form
+End Class

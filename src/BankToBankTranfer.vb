@@ -1,0 +1,3 @@
+Public Class BankToBankTranfer
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class CashBook
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class CashReceive
+    Inherits System.Windows.Forms.Form
+End Class

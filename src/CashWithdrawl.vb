@@ -1,0 +1,3 @@
+Public Class CashWithdrawl
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class DailySheet
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class DebitCredit
+    Inherits System.Windows.Forms.Form
+End Class

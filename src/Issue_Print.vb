@@ -1,0 +1,4 @@
+' Typed report of the program: the rows it is given through SetDataSource are what it shows.
+Public Class Issue_Print
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+End Class

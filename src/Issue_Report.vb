@@ -1,0 +1,3 @@
+Public Class Issue_Report
+    Inherits System.Windows.Forms.Form
+End Class

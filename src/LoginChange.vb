@@ -1,0 +1,3 @@
+Public Class LoginChange
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Open_bal
+    Inherits System.Windows.Forms.Form
+End Class

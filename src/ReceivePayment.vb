@@ -1,0 +1,3 @@
+Public Class ReceivePayment
+    Inherits System.Windows.Forms.Form
+End Class

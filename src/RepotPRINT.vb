@@ -1,0 +1,3 @@
+Public Class RepotPRINT
+    Inherits System.Windows.Forms.Form
+End Class

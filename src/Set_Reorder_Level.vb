@@ -1,0 +1,3 @@
+Public Class Set_Reorder_Level
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class Stock
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class backup
+    Inherits System.Windows.Forms.Form
+End Class
