@@ -1,0 +1,28 @@
+' Runs a screen in a process of its own, for the jobs that end the program
+' (Environment.Exit): what its message boxes say goes to standard output.
+' Arguments: "login" and pairs of user and password, tried in turn.
+Public Module Driver
+    Public Sub Main(ByVal args() As String)
+        Screen.Echo = True
+        Screen.Fresh("driver")
+        Dim f As New login
+        f.Show()
+        For n = 1 To args.Length - 1 Step 2
+            Part(Of TextBox)(f, "u1").Text = args(n)
+            Part(Of TextBox)(f, "pas").Text = args(n + 1)
+            Part(Of Button)(f, "btn_Login").PerformClick()
+        Next
+    End Sub
+
+    ''' <summary>Runs the driver with these arguments; gives what was said, one line each.</summary>
+    Public Function Run(ByVal ParamArray args() As String) As String()
+        Dim p As New Diagnostics.ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & String.Join(" ", args))
+        p.UseShellExecute = False
+        p.RedirectStandardOutput = True
+        Using child = Diagnostics.Process.Start(p)
+            Dim output = child.StandardOutput.ReadToEnd()
+            child.WaitForExit()
+            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Trim()).Where(Function(l) Not l.StartsWith("(")).ToArray()
+        End Using
+    End Function
+End Module

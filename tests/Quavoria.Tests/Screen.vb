@@ -1,0 +1,78 @@
+' Test helpers: a fresh data file for each test, and a watcher that closes each message box
+' (and each modal dialog) as it opens, recording what it said.
+Public Module Screen
+    Public ReadOnly Said As New System.Collections.Generic.List(Of String)
+    ''' <summary>The button the next message boxes are answered with.</summary>
+    Public Answer As DialogResult = DialogResult.Yes
+    ''' <summary>Set in a driver process, where what is said goes to standard output.</summary>
+    Public Echo As Boolean
+    <ThreadStatic> Private watcher As Timer
+
+    Public Function DataFolder(ByVal name As String) As String
+        Return System.IO.Path.Combine(System.IO.Path.GetTempPath(), "quavoria-" & name)
+    End Function
+
+    ''' <summary>Starts a test on a fresh data file, made from the schema at first use.</summary>
+    Public Sub Fresh(Optional ByVal name As String = "tests")
+        Dim folder = DataFolder(name)
+        System.IO.Directory.CreateDirectory(folder)
+        If cn IsNot Nothing Then cn.Close()
+        System.IO.File.Delete(System.IO.Path.Combine(folder, "prinerel_system.mdb"))
+        cn = New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\prinerel_system.mdb")
+        Said.Clear()
+        Answer = DialogResult.Yes
+        If watcher Is Nothing Then
+            watcher = New Timer With {.Interval = 20}
+            AddHandler watcher.Tick, AddressOf CloseDialogs
+            watcher.Start()
+        End If
+    End Sub
+
+    ''' <summary>The last thing a message box said, or "" when none spoke.</summary>
+    Public Function LastSaid() As String
+        Return If(Said.Count = 0, "", Said(Said.Count - 1))
+    End Function
+
+    ''' <summary>Runs a statement of the test's own on the data file.</summary>
+    Public Sub Execute(ByVal sql As String, ParamArray values() As Object)
+        cn.Open()
+        Try
+            Dim c As New OleDb.OleDbCommand(sql, cn)
+            For Each v In values
+                c.Parameters.AddWithValue("?", v)
+            Next
+            c.ExecuteNonQuery()
+        Finally
+            cn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Reads rows of the data file.</summary>
+    Public Function Rows(ByVal sql As String, ParamArray values() As Object) As DataRowCollection
+        Dim a As New OleDb.OleDbDataAdapter(sql, cn)
+        For Each v In values
+            a.SelectCommand.Parameters.AddWithValue("?", v)
+        Next
+        Dim d As New DataSet
+        a.Fill(d, "t")
+        cn.Close()
+        Return d.Tables("t").Rows
+    End Function
+
+    ''' <summary>A control that its form keeps private.</summary>
+    Public Function Part(Of T)(ByVal f As Form, ByVal name As String) As T
+        Return CType(f.GetType().GetField("_" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), T)
+    End Function
+
+    Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If text Is Nothing And Not f.Modal Then Continue For
+            Dim what = If(text Is Nothing, String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(text.GetValue(f))).Trim()
+            Said.Add(what)
+            If Echo Then Console.WriteLine(what)
+            f.DialogResult = Answer
+            f.Close()
+        Next
+    End Sub
+End Module
