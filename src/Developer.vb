@@ -1,4 +1,6 @@
 Public Class Developer
-    Inherits System.Windows.Forms.Form
-    Friend WithEvents mes As New System.Windows.Forms.Label
+
+    Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
+        Me.Close()
+    End Sub
 End Class

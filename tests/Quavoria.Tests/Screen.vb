@@ -9,7 +9,7 @@ Public Module Screen
     <ThreadStatic> Private watcher As Timer
 
     Public Function DataFolder(ByVal name As String) As String
-        Return System.IO.Path.Combine(System.IO.Path.GetTempPath(), "quavoria-" & name)
+        Return System.IO.Path.Combine(System.IO.Path.GetTempPath(), "quavoria-" & name & "-" & Diagnostics.Process.GetCurrentProcess().Id)
     End Function
 
     ''' <summary>Starts a test on a fresh data file, made from the schema at first use.</summary>
