@@ -1,3 +1,40 @@
+''' <summary>
+''' Copies the data file to a folder the user names. The copy is named with the day's date, so
+''' one copy is kept a day and a second backup on the same day replaces it.
+''' </summary>
 Public Class backup
-    Inherits System.Windows.Forms.Form
+
+    Private Sub browse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles browse.Click
+        If fbd.ShowDialog() = DialogResult.OK Then
+            fol.Text = fbd.SelectedPath
+        End If
+    End Sub
+
+    Private Sub bak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bak.Click
+        Try
+            If fol.Text.Trim = "" Or Not IO.Directory.Exists(fol.Text.Trim) Then
+                MsgBox(" Folder does not exist.")
+                Exit Sub
+            End If
+            ' The data file is the Data Source of the connection string, written with \ between
+            ' folders.
+            Dim src As String = ""
+            For Each part As String In cn.ConnectionString.Split(";")
+                If part.Trim.ToLower.StartsWith("data source") Then
+                    src = part.Substring(part.IndexOf("=") + 1).Trim.Replace("\", IO.Path.DirectorySeparatorChar)
+                End If
+            Next
+            ' The file is copied with the connection closed, so nothing is half written.
+            cn.Close()
+            Dim dest As String = IO.Path.Combine(fol.Text.Trim, "prinerel_system_" & Format(Now, "dd-MM-yyyy") & ".mdb")
+            IO.File.Copy(src, dest, True)
+            MsgBox(" Backup Saved as " & dest)
+        Catch ex As Exception
+            MsgBox(" Backup Failed. " + ex.ToString)
+        End Try
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Me.Close()
+    End Sub
 End Class

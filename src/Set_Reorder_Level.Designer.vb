@@ -1,0 +1,212 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Set_Reorder_Level
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.mat = New System.Windows.Forms.ComboBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.sqnt = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.cre = New System.Windows.Forms.TextBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.reo = New System.Windows.Forms.TextBox
+        Me.btnsave = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.dg1 = New System.Windows.Forms.DataGridView
+        Me.Panel1.SuspendLayout()
+        CType(Me.dg1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.BackColor = System.Drawing.Color.Cyan
+        Me.Panel1.Controls.Add(Me.Label5)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel1.Location = New System.Drawing.Point(0, 0)
+        Me.Panel1.Size = New System.Drawing.Size(520, 52)
+        Me.Panel1.TabIndex = 50
+        Me.Panel1.Name = "Panel1"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Times New Roman", 20.25!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Underline), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.Black
+        Me.Label5.Location = New System.Drawing.Point(134, 8)
+        Me.Label5.Size = New System.Drawing.Size(252, 31)
+        Me.Label5.TabIndex = 0
+        Me.Label5.Text = "Set Re-Order Level"
+        Me.Label5.Name = "Label5"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label1.Location = New System.Drawing.Point(20, 70)
+        Me.Label1.Size = New System.Drawing.Size(90, 16)
+        Me.Label1.TabIndex = 20
+        Me.Label1.Text = "Select Item"
+        Me.Label1.Name = "Label1"
+        '
+        'mat
+        '
+        Me.mat.FormattingEnabled = True
+        Me.mat.Location = New System.Drawing.Point(150, 68)
+        Me.mat.Size = New System.Drawing.Size(250, 21)
+        Me.mat.TabIndex = 0
+        Me.mat.Name = "mat"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label2.Location = New System.Drawing.Point(20, 100)
+        Me.Label2.Size = New System.Drawing.Size(90, 16)
+        Me.Label2.TabIndex = 20
+        Me.Label2.Text = "On Hand"
+        Me.Label2.Name = "Label2"
+        '
+        'sqnt
+        '
+        Me.sqnt.Location = New System.Drawing.Point(150, 98)
+        Me.sqnt.Size = New System.Drawing.Size(80, 20)
+        Me.sqnt.TabIndex = 5
+        Me.sqnt.ReadOnly = True
+        Me.sqnt.Name = "sqnt"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label3.Location = New System.Drawing.Point(250, 100)
+        Me.Label3.Size = New System.Drawing.Size(110, 16)
+        Me.Label3.TabIndex = 20
+        Me.Label3.Text = "Present Level"
+        Me.Label3.Name = "Label3"
+        '
+        'cre
+        '
+        Me.cre.Location = New System.Drawing.Point(370, 98)
+        Me.cre.Size = New System.Drawing.Size(70, 20)
+        Me.cre.TabIndex = 6
+        Me.cre.ReadOnly = True
+        Me.cre.Name = "cre"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label4.Location = New System.Drawing.Point(20, 130)
+        Me.Label4.Size = New System.Drawing.Size(125, 16)
+        Me.Label4.TabIndex = 20
+        Me.Label4.Text = "Re-Order Level"
+        Me.Label4.Name = "Label4"
+        '
+        'reo
+        '
+        Me.reo.Location = New System.Drawing.Point(150, 128)
+        Me.reo.Size = New System.Drawing.Size(80, 20)
+        Me.reo.TabIndex = 1
+        Me.reo.Name = "reo"
+        '
+        'btnsave
+        '
+        Me.btnsave.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.btnsave.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnsave.ForeColor = System.Drawing.Color.Black
+        Me.btnsave.Location = New System.Drawing.Point(250, 126)
+        Me.btnsave.Size = New System.Drawing.Size(80, 24)
+        Me.btnsave.TabIndex = 2
+        Me.btnsave.Text = "Save"
+        Me.btnsave.UseVisualStyleBackColor = False
+        Me.btnsave.Name = "btnsave"
+        '
+        'Button2
+        '
+        Me.Button2.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.Button2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Button2.ForeColor = System.Drawing.Color.Red
+        Me.Button2.Location = New System.Drawing.Point(340, 126)
+        Me.Button2.Size = New System.Drawing.Size(80, 24)
+        Me.Button2.TabIndex = 3
+        Me.Button2.Text = "Close"
+        Me.Button2.UseVisualStyleBackColor = False
+        Me.Button2.Name = "Button2"
+        '
+        'dg1
+        '
+        Me.dg1.AllowUserToAddRows = False
+        Me.dg1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.dg1.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.dg1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dg1.Location = New System.Drawing.Point(20, 165)
+        Me.dg1.ReadOnly = True
+        Me.dg1.Size = New System.Drawing.Size(480, 230)
+        Me.dg1.TabIndex = 4
+        Me.dg1.Name = "dg1"
+        '
+        'Set_Reorder_Level
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(520, 410)
+        Me.Controls.Add(Me.dg1)
+        Me.Controls.Add(Me.Button2)
+        Me.Controls.Add(Me.btnsave)
+        Me.Controls.Add(Me.reo)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.cre)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.sqnt)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.mat)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Panel1)
+        Me.Name = "Set_Reorder_Level"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Set Re-Order Level"
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        CType(Me.dg1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents mat As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents sqnt As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cre As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents reo As System.Windows.Forms.TextBox
+    Friend WithEvents btnsave As System.Windows.Forms.Button
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents dg1 As System.Windows.Forms.DataGridView
+End Class
