@@ -1,3 +1,5 @@
+''' <summary>
+''' Expenses (MainMenu "Expenses"): the payment screen, PayToParty, opened on the expense groups.
+''' </summary>
 Public Class ReceivePayment
-    Inherits System.Windows.Forms.Form
 End Class
