@@ -12,6 +12,7 @@ Public Module Driver
             Part(Of TextBox)(f, "pas").Text = args(n + 1)
             Part(Of Button)(f, "btn_Login").PerformClick()
         Next
+        Console.WriteLine("Still running.")
     End Sub
 
     ''' <summary>Runs the driver with these arguments; gives what was said, one line each.</summary>
@@ -22,7 +23,7 @@ Public Module Driver
         Using child = Diagnostics.Process.Start(p)
             Dim output = child.StandardOutput.ReadToEnd()
             child.WaitForExit()
-            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Trim()).Where(Function(l) Not l.StartsWith("(")).ToArray()
+            Return output.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(l) l.Trim()).ToArray()
         End Using
     End Function
 End Module
