@@ -17,7 +17,7 @@ Public Module Driver
 
     ''' <summary>Runs the driver with these arguments; gives what was said, one line each.</summary>
     Public Function Run(ByVal ParamArray args() As String) As String()
-        Dim p As New Diagnostics.ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ " & String.Join(" ", args))
+        Dim p As New Diagnostics.ProcessStartInfo("mono", """" & GetType(Driver).Assembly.Location & """ """ & String.Join(""" """, args) & """")
         p.UseShellExecute = False
         p.RedirectStandardOutput = True
         Using child = Diagnostics.Process.Start(p)

@@ -18,7 +18,7 @@ Public Module Screen
         System.IO.Directory.CreateDirectory(folder)
         If cn IsNot Nothing Then cn.Close()
         System.IO.File.Delete(System.IO.Path.Combine(folder, "prinerel_system.mdb"))
-        cn = New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\prinerel_system.mdb")
+        cn = Stand("OleDbConnection", "provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\prinerel_system.mdb")
         Said.Clear()
         Answer = DialogResult.Yes
         If watcher Is Nothing Then
@@ -27,6 +27,11 @@ Public Module Screen
             watcher.Start()
         End If
     End Sub
+
+    ''' <summary>A new object of the program's own data classes (the test project sees the framework's too).</summary>
+    Private Function Stand(ByVal name As String, ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(GetType(login).Assembly.GetType("System.Data.OleDb." & name), args)
+    End Function
 
     ''' <summary>The last thing a message box said, or "" when none spoke.</summary>
     Public Function LastSaid() As String
@@ -37,7 +42,7 @@ Public Module Screen
     Public Sub Execute(ByVal sql As String, ParamArray values() As Object)
         cn.Open()
         Try
-            Dim c As New OleDb.OleDbCommand(sql, cn)
+            Dim c = Stand("OleDbCommand", sql, cn)
             For Each v In values
                 c.Parameters.AddWithValue("?", v)
             Next
@@ -49,7 +54,7 @@ Public Module Screen
 
     ''' <summary>Reads rows of the data file.</summary>
     Public Function Rows(ByVal sql As String, ParamArray values() As Object) As DataRowCollection
-        Dim a As New OleDb.OleDbDataAdapter(sql, cn)
+        Dim a = Stand("OleDbDataAdapter", sql, cn)
         For Each v In values
             a.SelectCommand.Parameters.AddWithValue("?", v)
         Next
