@@ -11,8 +11,15 @@ Public Class AccountsTests
     Public Sub LedgerEntryMakesLedgersAndRefusesEmptyOrDuplicateNames()
         Screen.Fresh()
         Dim f As New LedgerEntry
+        ' As the sale screen's "Create Buyer Ledger" opens it: named and grouped before it shows.
+        f.rAs.Checked = True
+        f.leg.Text = "Ravi Traders"
+        f.grp.Text = "Sundry Debtors"
+        f.updat.Visible = False
+        f.remov.Visible = False
         f.Show()
-        MakeLedger(f, "Ravi Traders", "Sundry Debtors", True, "1500")
+        f.ob.Text = "1500"
+        f.save.PerformClick()
         Assert.Equal("Successfully Saved.", Screen.LastSaid())
         MakeLedger(f, "Gopal Suppliers", "Sundry Creditors", False, "700")
         Assert.Equal("Successfully Saved.", Screen.LastSaid())
