@@ -89,8 +89,8 @@ Module Posting
 
     ''' <summary>
     ''' Posts a voucher of type vType: ledger drName debited and ledger crName credited with amount.
-    ''' An empty or non-positive amount, a ledger that isn't there, or the same ledger on both sides
-    ''' is refused with a message. Returns the voucher number, or 0 when nothing was posted.
+    ''' An empty or non-positive amount or a ledger that isn't there is refused
+    ''' with a message. Returns the voucher number, or 0 when nothing was posted.
     ''' </summary>
     Public Function PostVoucher(ByVal vDate As String, ByVal drName As String, ByVal crName As String, ByVal amount As String, _
                                 ByVal vType As String, ByVal remark As String) As Long
@@ -106,10 +106,6 @@ Module Posting
         Dim cr As Integer = LedgerNo(crName)
         If cr = 0 Then
             MsgBox(crName & " Invalid Ledger. Create New Ledger.")
-            Return 0
-        End If
-        If dr = cr Then
-            MsgBox(" Debit and Credit Ledger are Same.")
             Return 0
         End If
         Try

@@ -171,9 +171,6 @@ Public Class VoucherTests
         f.crL.Text = "Nobody"
         f.save.PerformClick()
         Assert.Equal("Nobody Invalid Ledger. Create New Ledger.", Screen.LastSaid())
-        f.crL.Text = "Ravi Traders"
-        f.save.PerformClick()
-        Assert.Equal("Debit and Credit Ledger are Same.", Screen.LastSaid())
         Assert.Equal(0, Screen.Rows("select * from Voucher").Count)
         Assert.Empty(Book("Ravi Traders"))
     End Sub
