@@ -3,9 +3,12 @@
 ''' for their item lists, so a saved item shows there without restarting.
 ''' </summary>
 Public Class Add_Item
+    Dim gds As New DataSet
 
     Private Sub Add_Item_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadItems()
+        dg1.DataSource = gds
+        dg1.DataMember = "Item"
     End Sub
 
     ''' <summary>
@@ -50,13 +53,14 @@ Public Class Add_Item
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Refills the Item table the grid was bound to on Load, so the grid keeps its columns.
+    ''' </summary>
     Private Sub loadItems()
-        Dim lds As New DataSet
+        gds.Clear()
         st = "select * from Item order by Commodity"
         adp = New OleDb.OleDbDataAdapter(st, cn)
-        adp.Fill(lds, "Item")
-        dg1.DataSource = lds
-        dg1.DataMember = "Item"
+        adp.Fill(gds, "Item")
     End Sub
 
     Private Sub comm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles comm.KeyDown

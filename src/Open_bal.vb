@@ -3,6 +3,7 @@
 ''' and Open_Bal are set.
 ''' </summary>
 Public Class Open_bal
+    Dim gds As New DataSet
     Dim i As Integer
 
     Private Sub Open_bal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -16,6 +17,8 @@ Public Class Open_bal
                 mat.Items.Add(lds.Tables("Item").Rows(i).Item(0))
             Next
             loadStock()
+            dg1.DataSource = gds
+            dg1.DataMember = "Stock"
         Catch ex As Exception
             MsgBox(" Initial Entry. ")
         Finally
@@ -97,6 +100,8 @@ Public Class Open_bal
                 cmd.ExecuteNonQuery()
             End If
             MsgBox(" Successfully Saved.")
+            ' The selection is dropped as well, or the list keeps the saved item picked.
+            mat.SelectedIndex = -1
             mat.Text = ""
             uni.Text = ""
             sqnt.Text = ""
@@ -110,13 +115,14 @@ Public Class Open_bal
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Refills the Stock table the grid was bound to on Load, so the grid keeps its columns.
+    ''' </summary>
     Private Sub loadStock()
-        Dim lds As New DataSet
+        gds.Clear()
         st = "select * from Stock order by Item_Name"
         adp = New OleDb.OleDbDataAdapter(st, cn)
-        adp.Fill(lds, "Stock")
-        dg1.DataSource = lds
-        dg1.DataMember = "Stock"
+        adp.Fill(gds, "Stock")
     End Sub
 
     Private Sub mat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mat.KeyDown

@@ -16,14 +16,9 @@ Public Class backup
                 MsgBox(" Folder does not exist.")
                 Exit Sub
             End If
-            ' The data file is the Data Source of the connection string, written with \ between
-            ' folders.
-            Dim src As String = ""
-            For Each part As String In cn.ConnectionString.Split(";")
-                If part.Trim.ToLower.StartsWith("data source") Then
-                    src = part.Substring(part.IndexOf("=") + 1).Trim.Replace("\", IO.Path.DirectorySeparatorChar)
-                End If
-            Next
+            ' The data file is the Data Source of Module1's connection string, beside the
+            ' program, written with \ between folders.
+            Dim src As String = (Application.StartupPath & "\prinerel_system.mdb").Replace("\", IO.Path.DirectorySeparatorChar)
             ' The file is copied with the connection closed, so nothing is half written.
             cn.Close()
             Dim dest As String = IO.Path.Combine(fol.Text.Trim, "prinerel_system_" & Format(Now, "dd-MM-yyyy") & ".mdb")
