@@ -1,0 +1,109 @@
+Public Class BookTests
+    ' Ledgers as the ledger screen makes them: a Ledger row and its own L<Lid> table.
+    Private Sub Ledger(ByVal lid As Integer, ByVal name As String, ByVal obDebit As Double, ByVal obCredit As Double)
+        Screen.Execute("insert into Ledger values(?,?,'','','','','','01-01-2026',?,?)", lid, name, obDebit, obCredit)
+        Screen.Execute("create table L" & lid & " (vNo integer primary key, vDate text, DrCr text, Particular text, vType text, Debit double, Credit double, Remark text)")
+    End Sub
+
+    ' A voucher as the accounts screens post it: a Voucher row, then a debit to one ledger and a
+    ' credit to the other, each naming the other side.
+    Private Sub Post(ByVal vno As Integer, ByVal vdate As String, ByVal dr As Integer, ByVal drName As String, ByVal cr As Integer, ByVal crName As String, ByVal vtype As String, ByVal amount As Double)
+        Screen.Execute("insert into Voucher values(?,?)", vno, vdate)
+        Screen.Execute("insert into L" & dr & " values(?,?,'Dr',?,?,?,0,'')", vno, vdate, crName, vtype, amount)
+        Screen.Execute("insert into L" & cr & " values(?,?,'Cr',?,?,0,?,'')", vno, vdate, drName, vtype, amount)
+    End Sub
+
+    ' A cash sale as SaleOthers.finalS posts it: one row in Cash, amount on the debit side.
+    Private Sub CashSale(ByVal vno As Integer, ByVal vdate As String, ByVal memo As Integer, ByVal amount As Double)
+        Screen.Execute("insert into Voucher values(?,?)", vno, vdate)
+        Screen.Execute("insert into L1 values(?,?,'Cr','Ravi Traders',?,?,0,'')", vno, vdate, "Sale,M.No-" & memo, amount)
+    End Sub
+
+    ' Cash (1) opens with 400 Dr, Town Bank (2) with 1000 Dr; Ravi Traders (3) is a party.
+    ' Dates are chosen so that text order and date order differ.
+    Private Sub Accounts()
+        Ledger(1, "Cash", 400, 0)
+        Ledger(2, "Town Bank", 1000, 0)
+        Ledger(3, "Ravi Traders", 0, 0)
+        Screen.Execute("insert into BankMaster values(1,'Town Bank','Main Road','Town Bank','TOWN0001','1234567','Current')")
+        Post(1, "28-02-2026", 2, "Town Bank", 1, "Cash", "Contra", 500)
+        Post(2, "12-03-2026", 2, "Town Bank", 3, "Ravi Traders", "Receipt Journal", 2000)
+        Post(3, "10-03-2026", 3, "Ravi Traders", 2, "Town Bank", "Payment", 300)
+        Post(4, "02-04-2026", 1, "Cash", 2, "Town Bank", "Contra", 100)
+        CashSale(5, "11-03-2026", 7, 250)
+        Post(6, "06-03-2026", 1, "Cash", 3, "Ravi Traders", "Receipt", 700)
+    End Sub
+
+    <Fact>
+    Public Sub BankBookShowsThePeriodWithOpeningTotalsAndClosing()
+        Screen.Fresh()
+        Accounts()
+        Dim f As New BankBook
+        f.Show()
+        f.bnk.Text = "Town Bank"
+        f.dp1.Value = New Date(2026, 3, 5)
+        f.dp2.Value = New Date(2026, 3, 15)
+        f.view.PerformClick()
+        Assert.Equal({"3", "2"}, f.dg1.Rows.Cast(Of DataGridViewRow)().Select(Function(x) x.Cells(0).Value.ToString).ToArray())
+        Assert.Equal({"1500.00", "2000.00", "300.00", "3200.00"}, {f.ob.Text, f.tdr.Text, f.tcr.Text, f.cb.Text})
+
+        f.dp1.Value = New Date(2026, 6, 1)
+        f.dp2.Value = New Date(2026, 6, 30)
+        f.view.PerformClick()
+        Assert.Equal(0, f.dg1.Rows.Count)
+        Assert.Equal({"3100.00", "0.00", "0.00", "3100.00"}, {f.ob.Text, f.tdr.Text, f.tcr.Text, f.cb.Text})
+        Assert.Empty(Screen.Said)
+    End Sub
+
+    <Fact>
+    Public Sub CashBookShowsThePeriodWithOpeningTotalsAndClosing()
+        Screen.Fresh()
+        Accounts()
+        Dim f As New CashBook
+        f.Show()
+        f.dp1.Value = New Date(2026, 3, 5)
+        f.dp2.Value = New Date(2026, 3, 31)
+        f.view.PerformClick()
+        Assert.Equal({"6", "5"}, f.dg1.Rows.Cast(Of DataGridViewRow)().Select(Function(x) x.Cells(0).Value.ToString).ToArray())
+        Assert.Equal({"-100.00", "950.00", "0.00", "850.00"}, {f.ob.Text, f.tdr.Text, f.tcr.Text, f.cb.Text})
+
+        f.dp1.Value = New Date(2026, 1, 1)
+        f.dp2.Value = New Date(2026, 1, 31)
+        f.view.PerformClick()
+        Assert.Equal(0, f.dg1.Rows.Count)
+        Assert.Equal({"400.00", "0.00", "0.00", "400.00"}, {f.ob.Text, f.tdr.Text, f.tcr.Text, f.cb.Text})
+        Assert.Empty(Screen.Said)
+    End Sub
+
+    Private Function Report() As DataTable
+        Dim s = Application.OpenForms.OfType(Of RepotPRINT)().Last()
+        Assert.Equal("daybook", s.Text)
+        Dim t = CType(s.crv.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument).DataSource
+        s.Close()
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub DayBookShowsEveryLedgersEntriesOfThePeriod()
+        Screen.Fresh()
+        Accounts()
+        Dim f As New DayBook
+        f.Show()
+        f.dp1.Value = New Date(2026, 3, 5)
+        f.dp2.Value = New Date(2026, 3, 31)
+        f.print.PerformClick()
+        Assert.Empty(Screen.Said)
+        ' Receipt and Payment rows are left out as written; the sale and the journal remain.
+        Dim t = Report()
+        Assert.Equal({"5 Cash Sale,M.No-7 250 0", "2 Ravi Traders Receipt Journal 0 2000", "2 Town Bank Receipt Journal 2000 0"},
+                     t.Rows.Cast(Of DataRow)().Select(Function(x) String.Join(" ", x(0), x(2), x(3), x(4), x(5))).ToArray())
+        Assert.All(t.Rows.Cast(Of DataRow)(), Sub(x) Assert.Equal("For the Day of 05-03-2026", x(6).ToString))
+
+        f.dp1.Value = New Date(2026, 6, 1)
+        f.dp2.Value = New Date(2026, 6, 30)
+        f.print.PerformClick()
+        Assert.Empty(Screen.Said)
+        Assert.Equal(0, Report().Rows.Count)
+        Assert.Equal(0, Screen.Rows("select * from LedgerPrint").Count)
+    End Sub
+End Class
