@@ -19,10 +19,10 @@ Public Class BookTests
         Screen.Execute("insert into L1 values(?,?,'Cr','Ravi Traders',?,?,0,'')", vno, vdate, "Sale,M.No-" & memo, amount)
     End Sub
 
-    ' Cash (1) opens with 400 Dr, Town Bank (2) with 1000 Dr; Ravi Traders (3) is a party.
-    ' Dates are chosen so that text order and date order differ.
+    ' Cash (1, in the schema) opens with 400 Dr, Town Bank (2) with 1000 Dr; Ravi Traders (3) is
+    ' a party. Dates are chosen so that text order and date order differ.
     Private Sub Accounts()
-        Ledger(1, "Cash", 400, 0)
+        Screen.Execute("update Ledger set OBDebit=400 where Lname='Cash'")
         Ledger(2, "Town Bank", 1000, 0)
         Ledger(3, "Ravi Traders", 0, 0)
         Screen.Execute("insert into BankMaster values(1,'Town Bank','Main Road','Town Bank','TOWN0001','1234567','Current')")
