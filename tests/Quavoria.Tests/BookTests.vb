@@ -40,7 +40,11 @@ Public Class BookTests
         Accounts()
         Dim f As New BankBook
         f.Show()
-        f.bnk.Text = "Town Bank"
+        f.view.PerformClick()
+        Assert.Equal("Invalid Ledger. Create New Ledger.", Screen.LastSaid())
+        Screen.Said.Clear()
+        Assert.Equal({"Town Bank"}, f.bnk.Items.Cast(Of Object)().Select(Function(x) x.ToString).ToArray())
+        f.bnk.SelectedIndex = 0
         f.dp1.Value = New Date(2026, 3, 5)
         f.dp2.Value = New Date(2026, 3, 15)
         f.view.PerformClick()
