@@ -4,7 +4,7 @@ Partial Public Class SaleOthers
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim r As Int32
         r = LedgerId(cBuy.Text)
         If r = 0 Then
