@@ -156,7 +156,7 @@ Public Class SaleEventTests
         Dim f As New SaleOthers
         f.Show()
         f.cNo.Text = "1"
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, -1))
+        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 2)) ' the empty new-entry row
         Assert.Equal("0", f.TyNa.Text)
         Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 1))
         Assert.Equal({"Egg", "2", "Brown", "60", "300"}, {f.comm.Text, f.TyNa.Text, f.tyg.Text, f.qt.Text, f.net.Text})
