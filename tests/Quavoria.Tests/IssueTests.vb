@@ -87,7 +87,7 @@ Public Class IssueTests
     Public Sub ALineModifiedOrDeletedPutsItsStockRight()
         Stocked()
         Dim f = Chit()
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, -1))
+        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
         Assert.Equal("Selection is wrong. Double click on cell", Screen.LastSaid())
         Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
         Assert.Equal("Apple", f.txtpar1.Text)
