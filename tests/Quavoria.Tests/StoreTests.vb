@@ -21,6 +21,7 @@ Public Class StoreTests
         Assert.Equal(2, rows.Count)
         Assert.Equal({"Oil", "Ltr", "120.5"}, {rows(0)(0), rows(0)(1), CStr(rows(0)(2))})
         Assert.Equal({"Rice", "KG", "30"}, {rows(1)(0), rows(1)(1), CStr(rows(1)(2))})
+        Assert.Equal(2, f.dg1.Rows.Count)
         Dim g As New Issue
         g.Show()
         Assert.Contains("Oil", g.txtpar1.Items.Cast(Of Object).Select(Function(x) x.ToString))
