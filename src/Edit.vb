@@ -72,7 +72,7 @@ Public Class Edit
             dg1.Columns(2).HeaderText = " Mesurement Type "
             dg1.Columns(3).HeaderText = " Quantity"
             dg1.Columns(4).HeaderText = " Unit Rate"
-            dg1.Columns(5).HeaderText = " Remarks "
+            dg1.Columns(6).HeaderText = " Remarks "
 
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -120,7 +120,7 @@ Public Class Edit
             dg1.Columns(2).HeaderText = " Mesurement Type "
             dg1.Columns(3).HeaderText = " Quantity"
             dg1.Columns(4).HeaderText = " Unit Rate"
-            dg1.Columns(5).HeaderText = " Remarks "
+            dg1.Columns(6).HeaderText = " Remarks "
 
         Catch ex As Exception
             MsgBox("Value not properly inserted/File error")

@@ -389,7 +389,7 @@ Public Class Purchase
 
         Try
             Dim ds As New DataSet
-            st = "select address from Purchase_Master where supplier=?"
+            st = "select saddress from Purchase_Master where supplier=?"
             adp = New OleDb.OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("@supplier", sna.Text)
             adp.Fill(ds, "Purchase_Master")
