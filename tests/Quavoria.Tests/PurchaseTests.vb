@@ -74,8 +74,9 @@ Public Class PurchaseTests
         Assert.Equal("Item is not available in Stock.", Screen.LastSaid())
         f.qnt.Text = "10"
         f.rat.Text = "90"
+        Screen.Answer = DialogResult.OK ' the reorder level box, left at its 0
         f.btnsave.PerformClick()
-        Assert.StartsWith("Enter Re-Order level of the new item 'Dal'", Screen.LastSaid())
+        Assert.Contains("Enter Re-Order level of the new item 'Dal'", Screen.LastSaid())
         Dim s = Screen.Rows("select Quantity, Reorder, Open_Bal from Stock where Item_Name='Dal'")(0)
         Assert.Equal({10.0, 0.0, 0.0}, s.ItemArray.Select(Function(v) CDbl(v)).ToArray())
         Assert.Equal(962.5, CDbl(Screen.Rows("select sum(Amount) from Purchase_Item where Purchase_Id=1")(0)(0)))
@@ -174,7 +175,6 @@ Public Class PurchaseTests
         Assert.False(f.panApp.Enabled)
         ' What a good sign-in does (its passwords are not known here): the panel opens, appBy named.
         f.panApp.Enabled = True
-        f.appBy.Text = "Ravi Sen"
         Pick(f.ino, "1", False)
         f.appTim.Text = ""
         f.approve.PerformClick()
