@@ -172,7 +172,7 @@ Partial Class Inword_Report
         '
         'dtpfrom
         '
-        Me.dtpfrom.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpfrom.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpfrom.Location = New System.Drawing.Point(59, 9)
         Me.dtpfrom.Name = "dtpfrom"
         Me.dtpfrom.Size = New System.Drawing.Size(105, 20)
@@ -180,7 +180,7 @@ Partial Class Inword_Report
         '
         'dtpto
         '
-        Me.dtpto.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpto.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
         Me.dtpto.Location = New System.Drawing.Point(203, 10)
         Me.dtpto.Name = "dtpto"
         Me.dtpto.Size = New System.Drawing.Size(106, 20)
@@ -259,7 +259,7 @@ Partial Class Inword_Report
         '
         'dg1
         '
-        Me.dg1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.dg1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.ColumnHeader
         Me.dg1.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
         Me.dg1.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.dg1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -388,7 +388,7 @@ Partial Class Purchase
         '
         'dg1
         '
-        Me.dg1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
+        Me.dg1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.ColumnHeader
         Me.dg1.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
         Me.dg1.BackgroundColor = System.Drawing.Color.White
         Me.dg1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
@@ -486,7 +486,6 @@ Partial Class Purchase
         Me.GroupBox10.TabIndex = 146
         Me.GroupBox10.TabStop = False
         Me.GroupBox10.Text = "Inward Data"
-        Me.GroupBox10.Visible = False
         '
         'rRej
         '

@@ -451,10 +451,9 @@ Public Class Purchase
             If sna.Text.Trim = "" Then
                 sna.Text = "NA"
             End If
-            ' Without a challan number, both the number and its date are stored as "*".
+            ' Without a challan number, the number is stored as "*" (cda is a date picker, which takes no "*").
             If cno.Text.Trim = "" Then
                 cno.Text = "*"
-                cda.Text = "*"
             End If
             If pno.Text.Trim = "" Then
                 pno.Text = "*"

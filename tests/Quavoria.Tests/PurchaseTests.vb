@@ -18,7 +18,7 @@ Public Class PurchaseTests
 
     ''' <summary>An inward written straight to the data, with lines of (item, quantity, rate).</summary>
     Private Shared Sub Inward(ByVal id As Integer, ByVal dated As String, ByVal supplier As String, ByVal status As String, ByVal ParamArray lines() As Object)
-        Screen.Execute("insert into Purchase_Master values(?,?,?,?,'*','01-03-2026','*','*','NA',?,'01-01-2013','*','*','*')", id, dated, supplier, supplier & " Road", status)
+        Screen.Execute("insert into Purchase_Master values(?,?,?,?,'*','01-03-2026','*','01-03-2026','NA',?,'01-01-2013','*','*','*')", id, dated, supplier, supplier & " Road", status)
         For n = 0 To lines.Length - 1 Step 3
             Screen.Execute("insert into Purchase_Item values(?,?,'Kg',?,?,?,'')", id, lines(n), lines(n + 1), lines(n + 2), lines(n + 1) * lines(n + 2))
         Next
