@@ -389,7 +389,7 @@ Public Class Purchase
 
         Try
             Dim ds As New DataSet
-            st = "select address from Purchase_Master where supplier=?"
+            st = "select saddress from Purchase_Master where supplier=?"
             adp = New OleDb.OleDbDataAdapter(st, cn)
             adp.SelectCommand.Parameters.AddWithValue("@supplier", sna.Text)
             adp.Fill(ds, "Purchase_Master")
@@ -451,10 +451,9 @@ Public Class Purchase
             If sna.Text.Trim = "" Then
                 sna.Text = "NA"
             End If
-            ' Without a challan number, both the number and its date are stored as "*".
+            ' Without a challan number, the number is stored as "*" (cda is a date picker, which takes no "*").
             If cno.Text.Trim = "" Then
                 cno.Text = "*"
-                cda.Text = "*"
             End If
             If pno.Text.Trim = "" Then
                 pno.Text = "*"
