@@ -378,11 +378,14 @@ Partial Public Class SaleOthers
 
             Dim vn As Integer
             '************************************  delete voucher ledger
+            ' A cash buyer may have no ledger (LedgerId 0), and so no L table to delete from.
             vn = LedgerId(cBuy.Text)
-            st = "delete from L" & vn & " where vNo=?"
-            cmd = New OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("@vNo", Val(vno.Text))
-            cmd.ExecuteNonQuery()
+            If vn <> 0 Then
+                st = "delete from L" & vn & " where vNo=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("@vNo", Val(vno.Text))
+                cmd.ExecuteNonQuery()
+            End If
             vn = LedgerId(lna.Text)
             st = "delete from L" & vn & " where vNo=?"
             cmd = New OleDbCommand(st, cn)
@@ -402,8 +405,8 @@ Partial Public Class SaleOthers
         End Try
     End Sub
     ''' <summary>
-    ''' Appends the words for 1 to 99 to w. For example, 15 gives " Fifteen", 40 gives " Fourty",
-    ''' and 45 gives " Fourty  Five"; the double space appears because each word starts with a
+    ''' Appends the words for 1 to 99 to w. For example, 15 gives " Fifteen", 40 gives " Forty",
+    ''' and 45 gives " Forty  Five"; the double space appears because each word starts with a
     ''' space.
     ''' </summary>
     Sub fun(ByVal n As Integer)
@@ -463,7 +466,7 @@ Partial Public Class SaleOthers
         t(1) = " Ten"
         t(2) = " Twenty"
         t(3) = " Thirty"
-        t(4) = " Fourty"
+        t(4) = " Forty"
         t(5) = " Fifty"
         t(6) = " Sixty"
         t(7) = " Seventy"

@@ -335,14 +335,16 @@ Partial Public Class SaleOthers
             cmd.Parameters.AddWithValue("?", TyNa.Text)
             cmd.Parameters.AddWithValue("?", tyg.Text)
             r = cmd.ExecuteNonQuery()
-            ' The ledger rows for vno are deleted even when no item row matched. If comm has no
-            ' ledger, LedgerId returns 0 and the table name becomes L0.
+            ' The ledger rows for vno are deleted even when no item row matched. A commodity with
+            ' no ledger (LedgerId 0) has no L table, so there is nothing to delete.
             Dim lid As Integer = LedgerId(comm.Text)
             ' The ledger table name is joined in as text because a parameter cannot name a table.
-            st = "delete from L" & lid & " where vNo=?"
-            cmd = New OleDbCommand(st, cn)
-            cmd.Parameters.AddWithValue("?", vno.Text)
-            cmd.ExecuteNonQuery()
+            If lid <> 0 Then
+                st = "delete from L" & lid & " where vNo=?"
+                cmd = New OleDbCommand(st, cn)
+                cmd.Parameters.AddWithValue("?", vno.Text)
+                cmd.ExecuteNonQuery()
+            End If
 
             st = "select  * from SaleITEM where Challan=" & Val(cNo.Text)
             showItem(st)

@@ -211,6 +211,8 @@ Partial Public Class SaleOthers
                     MsgBox("Buyer is New One. At first Create its Ledger.")
                     Exit Sub
                 End If
+                ' A credit sale goes to the buyer's own ledger (rd33_Click left lna blank).
+                lna.Text = cBuy.Text.Trim
             End If
             If cNo.Text.Trim = "" Or cBuy.Text = "" Then
                 MsgBox(" Empty Field Data.")
