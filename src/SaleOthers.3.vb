@@ -518,7 +518,11 @@ Partial Public Class SaleOthers
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' This handler also runs on Load and fixes the printer used by PrintDocument1.
-        Me.PrintDocument1.PrinterSettings.PrinterName = "RP3150 STAR(U) 1"
+        ' This handler also runs on Load and fixes the printer used by PrintDocument1. Where that
+        ' printer is not installed, Mono throws here; the screen then loads without it.
+        Try
+            Me.PrintDocument1.PrinterSettings.PrinterName = "RP3150 STAR(U) 1"
+        Catch ex As Exception
+        End Try
     End Sub
 End Class

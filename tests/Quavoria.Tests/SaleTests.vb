@@ -1,11 +1,10 @@
 ' The egg sale screen (SaleOthers). Memos are written here as rows (the memo's own save sits
 ' behind the expiry check); every job after it runs through the screen.
 Public Class SaleTests
-    ''' <summary>Cash (1) and the buyer Ravi Traders (2) with their L tables, a bank, three
+    ''' <summary>Cash (1, in the schema) and the buyer Ravi Traders (2) with their L tables, a bank, three
     ''' commodities; memo 1 a cash sale to Walk-in (no ledger), memo 2 a credit sale to Ravi.</summary>
     Private Shared Sub Setup()
         Screen.Fresh()
-        Ledger(1, "Cash", "Cash & Bank Balances", "", "01-04-2025", 0, 0)
         Ledger(2, "Ravi Traders", "Sundry Debtors", "Main Road", "01-04-2025", 1000, 0)
         Screen.Execute("insert into BankMaster values(7,'State Bank Ledger','Town','State Bank','SB01','1234','SB')")
         Screen.Execute("insert into Item values('Egg','Pcs',5)")
@@ -197,8 +196,8 @@ Public Class SaleTests
         Dim f = Open(2)
         f.finalS.PerformClick()
         Assert.Equal("Successfully Ledger Saved.", Screen.LastSaid())
-        Dim r = Screen.Rows("select vNo,DrCr,Particular,Debit from L2")(0)
-        Assert.Equal({"2", "Cr", "Egg", "3000"}, r.ItemArray.Select(Function(x) x.ToString()).ToArray())
+        Dim r = Screen.Rows("select vNo,vType,Debit,Credit from L2")(0)
+        Assert.Equal({"2", "Sale Journal M.No-2", "3000", "0"}, r.ItemArray.Select(Function(x) x.ToString()).ToArray())
 
         f.cNo.SelectedItem = "3"   ' a credit buyer with no ledger
         f.finalS.PerformClick()
@@ -283,7 +282,9 @@ Public Class SaleTests
         Assert.Equal(1, r.Count)
         Assert.Equal({"Ravi Traders", "1300", "3000", "400", "600", "1000", "3300", "01-01-2026 To 31-01-2026"}, r(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
         Assert.Equal("1", f.co.Text)
-        Assert.Equal("3300.00", f.dg1.Rows(f.dg1.Rows.Count - 1).Cells(7).Value)
+        Dim total = f.dg1.Rows(f.dg1.Rows.Count - 2)   ' above the new-entry row
+        Assert.Equal({"TOTAL =", "1300", "3300"}, {total.Cells(0).Value.ToString().Trim(), total.Cells(2).Value.ToString(), total.Cells(7).Value.ToString()})
+        Assert.Empty(Screen.Said)
     End Sub
 
     <Fact>
@@ -304,7 +305,7 @@ Public Class SaleTests
         End Try
         Assert.Equal("You can find the file report.xls", Screen.LastSaid())
         Dim lines = IO.File.ReadAllLines(IO.Path.Combine(folder, "report.xls"))
-        Assert.Equal(5, lines.Length)
+        Assert.Equal(4, lines.Length)
         Assert.StartsWith("Challan" & vbTab & "Commodity" & vbTab, lines(0))
         Assert.Equal("Walk-in", lines(1).Split(vbTab(0)).Last())
         Assert.IsType(Of ComponentModel.Win32Exception)(failure)   ' excel.Exe is not on this machine
