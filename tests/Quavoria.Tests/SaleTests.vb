@@ -1,8 +1,9 @@
 ' The egg sale screen (SaleOthers). Memos are written here as rows (the memo's own save sits
 ' behind the expiry check); every job after it runs through the screen.
 Public Class SaleTests
-    ''' <summary>Cash (1, in the schema) and the buyer Ravi Traders (2) with their L tables, a bank, three
-    ''' commodities; memo 1 a cash sale to Walk-in (no ledger), memo 2 a credit sale to Ravi.</summary>
+    ''' <summary>Cash (1, from the schema) and the buyer Ravi Traders (2) with their L tables, a
+    ''' bank, three commodities; memo 1 a cash sale to Walk-in (no ledger), memo 2 a credit sale
+    ''' to Ravi.</summary>
     Private Shared Sub Setup()
         Screen.Fresh()
         Ledger(2, "Ravi Traders", "Sundry Debtors", "Main Road", "01-04-2025", 1000, 0)
