@@ -110,4 +110,18 @@ Public Class BookTests
         Assert.Equal(0, Report().Rows.Count)
         Assert.Equal(0, Screen.Rows("select * from LedgerPrint").Count)
     End Sub
+
+    <Fact>
+    Public Sub DayBookPutsTheEmployeeBeforeASalaryLedger()
+        Screen.Fresh()
+        Ledger(2, "Salary, Wages, Bonus & Advance", 0, 0)
+        Post(1, "08-03-2026", 2, "Salary, Wages, Bonus & Advance", 1, "Cash", "Journal", 900)
+        Screen.Execute("insert into BonusSalaryItem values(1,'08-03-2026','Journal',900,'Anil')")
+        Dim f As New DayBook
+        f.Show()
+        f.dp1.Value = New Date(2026, 3, 8)
+        f.dp2.Value = New Date(2026, 3, 8)
+        f.print.PerformClick()
+        Assert.Contains("Anil-Salary, Wages, Bonus & Advance", Report().Rows.Cast(Of DataRow)().Select(Function(x) x(2).ToString))
+    End Sub
 End Class

@@ -49,6 +49,11 @@ Public Class SaleTests
     End Function
 
     <Fact>
+    Public Sub SavingAMemoDatedPastTheExpiryEndsTheProgram()
+        Assert.Equal({"Software Has Been Expired. Renew Immediately. OK"}, Driver.Run("sale"))
+    End Sub
+
+    <Fact>
     Public Sub OpeningListsMemosAndChoosingOneFillsTheScreen()
         Setup()
         Dim f As New SaleOthers
