@@ -1,58 +1,9 @@
 ''' <summary>
-''' The Cash ledger for a period: its entries in date order, the opening balance, the totals and
-''' the closing balance.
+''' The Cash ledger for a period: the bank book's screen, on the ledger "Cash".
 ''' </summary>
 Public Class CashBook
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Me.Close()
-    End Sub
-
-    Private Sub view_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles view.Click
-        Try
-            If cn.State = ConnectionState.Closed Then cn.Open()
-            st = "select * from Ledger where Lname=?"
-            adp = New OleDb.OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", "Cash")
-            ds1 = New DataSet
-            If adp.Fill(ds1, "cha") = 0 Then
-                MsgBox("Cash Invalid Ledger. Create New Ledger.")
-                Exit Sub
-            End If
-            Dim lid As String = ds1.Tables("cha").Rows(0).Item(0).ToString
-            ' Opening balance: the ledger's opening debit less its opening credit, then every
-            ' entry before the first day of the period.
-            Dim bal As Double = Val(ds1.Tables("cha").Rows(0).Item(8).ToString) - Val(ds1.Tables("cha").Rows(0).Item(9).ToString)
-            st = "select * from L" & lid & " where cdate(vDate)<cdate(?)"
-            adp = New OleDb.OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", dp1.Text)
-            Dim dsb As New DataSet
-            r = adp.Fill(dsb, "cha")
-            For i = 0 To r - 1
-                bal = bal + Val(dsb.Tables("cha").Rows(i).Item(5).ToString) - Val(dsb.Tables("cha").Rows(i).Item(6).ToString)
-            Next
-            ob.Text = Format(bal, "0.00")
-
-            st = "select * from L" & lid & " where cdate(vDate) between cdate(?) and cdate(?) order by cdate(vDate),vNo"
-            adp = New OleDb.OleDbDataAdapter(st, cn)
-            adp.SelectCommand.Parameters.AddWithValue("?", dp1.Text)
-            adp.SelectCommand.Parameters.AddWithValue("?", dp2.Text)
-            dsDepo = New DataSet
-            r = adp.Fill(dsDepo, "cha")
-            dg1.DataSource = dsDepo
-            dg1.DataMember = "cha"
-            Dim dt, ct As Double
-            For i = 0 To r - 1
-                dt = dt + Val(dsDepo.Tables("cha").Rows(i).Item(5).ToString)
-                ct = ct + Val(dsDepo.Tables("cha").Rows(i).Item(6).ToString)
-            Next
-            tdr.Text = Format(dt, "0.00")
-            tcr.Text = Format(ct, "0.00")
-            cb.Text = Format(bal + dt - ct, "0.00")
-        Catch ex As Exception
-            MsgBox(ex.ToString)
-        Finally
-            cn.Close()
-        End Try
+    Private Sub CashBook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        bnk.Text = "Cash"
     End Sub
 End Class
