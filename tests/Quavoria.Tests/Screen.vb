@@ -70,7 +70,7 @@ Public Module Screen
     End Function
 
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.IsDisposed).ToList()
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If text Is Nothing And Not f.Modal Then Continue For
             Dim what = If(text Is Nothing, String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(text.GetValue(f))).Trim()
