@@ -1,10 +1,4 @@
 Public Class BookTests
-    ' Ledgers as the ledger screen makes them: a Ledger row and its own L<Lid> table.
-    Private Sub Ledger(ByVal lid As Integer, ByVal name As String, ByVal obDebit As Double, ByVal obCredit As Double)
-        Screen.Execute("insert into Ledger values(?,?,'','','','','','01-01-2026',?,?)", lid, name, obDebit, obCredit)
-        Screen.Execute("create table L" & lid & " (vNo integer primary key, vDate text, DrCr text, Particular text, vType text, Debit double, Credit double, Remark text)")
-    End Sub
-
     ' A voucher as the accounts screens post it: a Voucher row, then a debit to one ledger and a
     ' credit to the other, each naming the other side.
     Private Sub Post(ByVal vno As Integer, ByVal vdate As String, ByVal dr As Integer, ByVal drName As String, ByVal cr As Integer, ByVal crName As String, ByVal vtype As String, ByVal amount As Double)
@@ -23,8 +17,8 @@ Public Class BookTests
     ' a party. Dates are chosen so that text order and date order differ.
     Private Sub Accounts()
         Screen.Execute("update Ledger set OBDebit=400 where Lname='Cash'")
-        Ledger(2, "Town Bank", 1000, 0)
-        Ledger(3, "Ravi Traders", 0, 0)
+        Screen.Ledger(2, "Town Bank", "", "01-01-2026", 1000, 0)
+        Screen.Ledger(3, "Ravi Traders", "", "01-01-2026", 0, 0)
         Screen.Execute("insert into BankMaster values(1,'Town Bank','Main Road','Town Bank','TOWN0001','1234567','Current')")
         Post(1, "28-02-2026", 2, "Town Bank", 1, "Cash", "Contra", 500)
         Post(2, "12-03-2026", 2, "Town Bank", 3, "Ravi Traders", "Receipt Journal", 2000)
@@ -114,7 +108,7 @@ Public Class BookTests
     <Fact>
     Public Sub DayBookPutsTheEmployeeBeforeASalaryLedger()
         Screen.Fresh()
-        Ledger(2, "Salary, Wages, Bonus & Advance", 0, 0)
+        Screen.Ledger(2, "Salary, Wages, Bonus & Advance", "", "01-01-2026", 0, 0)
         Post(1, "08-03-2026", 2, "Salary, Wages, Bonus & Advance", 1, "Cash", "Journal", 900)
         Screen.Execute("insert into BonusSalaryItem values(1,'08-03-2026','Journal',900,'Anil')")
         Dim f As New DayBook

@@ -14,10 +14,6 @@ Public Class IssueTests
         Return Screen.Rows("select Quantity from Stock where Item_Name=?", item)(0)(0)
     End Function
 
-    Private Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Chit 1 to Ravi, Farm 2, with Apple 5 and Pear 8 (stock left: Apple 7, Pear 12).</summary>
     Private Function Chit() As Issue
         Dim f As New Issue
@@ -87,16 +83,16 @@ Public Class IssueTests
     Public Sub ALineModifiedOrDeletedPutsItsStockRight()
         Stocked()
         Dim f = Chit()
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 2))
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 2))
         Assert.Equal("Selection is wrong. Double click on cell", Screen.LastSaid())
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 0))
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))
         Assert.Equal("Apple", f.txtpar1.Text)
         f.txtq1.Text = "3"
         f.modify_item.PerformClick()
         Assert.Equal(9.0, Stock("Apple"))
         Assert.Equal(3.0, Screen.Rows("select Quantity from Issue_Item where Parti='Apple'")(0)(0))
         Assert.Equal("Total Quantity=11", f.totq.Text)
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(0, 1))
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 1))
         Screen.Answer = DialogResult.No
         f.dele_item.PerformClick()
         Assert.Equal(12.0, Stock("Pear"))
@@ -117,7 +113,7 @@ Public Class IssueTests
         Assert.Contains("Ravi", f.ito.Items.Cast(Of Object).Select(Function(o) o.ToString))
         f.ito.SelectedItem = "Ravi"
         Assert.Equal("Farm 2", f.iad.Text)
-        Raise(f.cno, "OnClick", EventArgs.Empty)
+        Raise(f.cno, "Click")
         f.cno.SelectedIndex = 0
         Assert.Equal("Ravi", f.ito.Text)
         Assert.Equal("No. of Item=2", f.icount.Text)
@@ -140,10 +136,10 @@ Public Class IssueTests
         Stocked()
         Dim f = Chit()
         f.cno.Text = "9"
-        Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
+        Raise(f.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
         Assert.Equal("Wrong Chit No.", Screen.LastSaid())
         f.cno.Text = "1"
-        Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
+        Raise(f.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
         Dim p = Application.OpenForms.OfType(Of Print_Issue)().Last()
         Dim rows = CType(p.crvissue.ReportSource, Issue_Print).DataSource.Rows
         Assert.Equal(2, rows.Count)

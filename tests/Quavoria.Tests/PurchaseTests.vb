@@ -1,19 +1,14 @@
 ' Receiving items: Purchase (Receive Item), Edit (Item Price Edit), Inword_Report (Receive Report)
 ' and the inward print.
 Public Class PurchaseTests
-    ''' <summary>Raises an event that has no PerformClick (a double-click, a link click, a list opened).</summary>
-    Private Shared Sub Raise(ByVal c As Control, ByVal handler As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-
     ''' <summary>Opens a list the screen fills on click and picks the entry shown as text.</summary>
     Private Shared Sub Pick(ByVal c As ComboBox, ByVal text As String, Optional ByVal fill As Boolean = True)
-        If fill Then Raise(c, "OnClick", EventArgs.Empty)
+        If fill Then Raise(c, "Click")
         c.SelectedIndex = c.FindStringExact(text)
     End Sub
 
     Private Shared Sub DoubleClick(ByVal g As DataGridView, ByVal row As Integer, ByVal col As Integer)
-        Raise(g, "OnCellDoubleClick", New DataGridViewCellEventArgs(col, row))
+        Raise(g, "CellDoubleClick", New DataGridViewCellEventArgs(col, row))
     End Sub
 
     ''' <summary>An inward written straight to the data, with lines of (item, quantity, rate).</summary>
@@ -231,10 +226,10 @@ Public Class PurchaseTests
         f.Show()
         Dim link = New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0))
         f.ino.Text = "1"
-        Raise(f.LinkLabel1, "OnLinkClicked", link)
+        Raise(f.LinkLabel1, "LinkClicked", link)
         Assert.Equal("Unapproved Inword No. can not be printed.", Screen.LastSaid())
         f.ino.Text = "2"
-        Raise(f.LinkLabel1, "OnLinkClicked", link)
+        Raise(f.LinkLabel1, "LinkClicked", link)
         Dim p = Application.OpenForms.OfType(Of Print_Inword)().Single()
         Dim shown As DataTable = CType(p.crvinword.ReportSource, Inword_Print).DataSource
         Assert.Equal(2, shown.Rows.Count)

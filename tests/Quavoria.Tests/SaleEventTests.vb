@@ -10,15 +10,6 @@ Public Class SaleEventTests
         Screen.Execute("insert into SaleItem values(?,?,1,?,?,5,?,0,?,0,0,?,'Nos',?)", no, commodity, qty, qty, net, shed, net, egg)
     End Sub
 
-    Private Sub Ledger(ByVal id As Integer, ByVal name As String, ByVal ob As Double)
-        Screen.Execute("insert into Ledger values(?,?,'','Cash & Bank Balances','Asset','','','01-01-2025',?,0)", id, name, ob)
-        Screen.Execute("create table L" & id & "(vNo integer primary key, vDate text, DrCr text, Particular text, vType text, Debit real, Credit real, Remark text)")
-    End Sub
-
-    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal args As EventArgs)
-        c.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {args})
-    End Sub
-
     <Fact>
     Public Sub PeriodReportsListCashCreditAndOtherCommodities()
         Screen.Fresh()
@@ -81,10 +72,10 @@ Public Class SaleEventTests
         Screen.Fresh()
         Screen.Execute("insert into BankMaster values(1,'Axis Bank A/c','Main','Axis','AX01','111','SB')")
         Screen.Execute("insert into BankMaster values(2,'State Bank','Town','State Bank','SB02','222','CA')")
-        Ledger(5, "Axis Bank A/c", 1000)
+        Screen.Ledger(5, "Axis Bank A/c", "Cash & Bank Balances", "01-01-2025", 1000, 0)
         Screen.Execute("insert into L5 values(1,'02-01-2026','Dr','Ravi','Receipt Journal',500,0,'')")
         Screen.Execute("insert into L5 values(2,'03-01-2026','Cr','Cash','Contra',0,200,'')")
-        Ledger(6, "State Bank", 0)
+        Screen.Ledger(6, "State Bank", "Cash & Bank Balances", "01-01-2025", 0, 0)
         Dim f As New SaleOthers
         f.Show()
         f.fAmt.Text = "250"
@@ -93,7 +84,7 @@ Public Class SaleEventTests
         f.toBan.SelectedIndex = 0
         Assert.Equal({"1", "Axis Bank A/c", "111", "1300", "1550"}, {f.idno.Text, f.lna.Text, f.toAcno.Text, f.toBal.Text, f.bal.Text})
         f.fAmt.Text = "1000"
-        Raise(f.bal, "OnClick", EventArgs.Empty)
+        Raise(f.bal, "Click")
         Assert.Equal("2300", f.bal.Text)
         Assert.Empty(Screen.Said)
     End Sub
@@ -156,9 +147,9 @@ Public Class SaleEventTests
         Dim f As New SaleOthers
         f.Show()
         f.cNo.Text = "1"
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 2)) ' the empty new-entry row
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(3, 2)) ' the empty new-entry row
         Assert.Equal("0", f.TyNa.Text)
-        Raise(f.dg1, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 1))
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
         Assert.Equal({"Egg", "2", "Brown", "60", "300"}, {f.comm.Text, f.TyNa.Text, f.tyg.Text, f.qt.Text, f.net.Text})
         f.delete_item.PerformClick()
         Assert.Equal({"1"}, Screen.Rows("select ShedNo from SaleItem where Challan=1").Cast(Of DataRow).Select(Function(x) x(0).ToString))

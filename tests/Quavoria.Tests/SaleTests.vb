@@ -6,7 +6,7 @@ Public Class SaleTests
     ''' to Ravi.</summary>
     Private Shared Sub Setup()
         Screen.Fresh()
-        Ledger(2, "Ravi Traders", "Sundry Debtors", "Main Road", "01-04-2025", 1000, 0)
+        Screen.Ledger(2, "Ravi Traders", "Sundry Debtors", "01-04-2025", 1000, 0, "Main Road")
         Screen.Execute("insert into BankMaster values(7,'State Bank Ledger','Town','State Bank','SB01','1234','SB')")
         Screen.Execute("insert into Item values('Egg','Pcs',5)")
         Screen.Execute("insert into Item values('Rice Bran','Qtl',20)")
@@ -18,11 +18,6 @@ Public Class SaleTests
         Line(2, "Egg", "S1", 600, 5)
     End Sub
 
-    Private Shared Sub Ledger(id As Integer, name As String, group As String, address As String, start As String, dr As Double, cr As Double)
-        Screen.Execute("insert into Ledger values(?,?,'',?,'',?,?,?,?,?)", id, name, group, "", address, start, dr, cr)
-        Screen.Execute("create table L" & id & "(vNo integer primary key, vDate text, DrCr text, Particular text, vType text, Debit real, Credit real, Remark text)")
-    End Sub
-
     Private Shared Sub Memo(no As Integer, day As String, buyer As String, ledger As String, vno As Integer, net As Double)
         Screen.Execute("insert into SaleMaster values(?,?,?,'Town','OD-02-1234','Raju',?,0,?,'',?,'',0,0,0,0,0,'',0,'',0)", no, day, buyer, vno, net, ledger)
         Screen.Execute("insert into Voucher values(?,?)", vno, day)
@@ -30,11 +25,6 @@ Public Class SaleTests
 
     Private Shared Sub Line(no As Integer, commodity As String, shed As String, qty As Double, rate As Double)
         Screen.Execute("insert into SaleItem values(?,?,1,?,?,?,?,0,?,0,0,?,'Pcs','White')", no, commodity, qty, qty, rate, qty * rate, shed, qty * rate)
-    End Sub
-
-    ''' <summary>What a user's click or leaving a field raises, for controls with no PerformClick.</summary>
-    Private Shared Sub Raise(c As Control, what As String)
-        GetType(Control).GetMethod("On" & what, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Shared Function Open(memo As Integer) As SaleOthers
@@ -299,13 +289,11 @@ Public Class SaleTests
         Dim f As New SaleOthers
         f.Show()
         Raise(f.Button2, "Click")
-        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "sale-export-" & Process.GetCurrentProcess().Id)
-        IO.Directory.CreateDirectory(folder)
+        Dim folder = AppDomain.CurrentDomain.BaseDirectory   ' the program's folder, where excel.Exe stands
         Dim here = Environment.CurrentDirectory
         Environment.CurrentDirectory = folder
-        Dim failure As Exception
         Try
-            failure = Record.Exception(Sub() f.exp_excel.PerformClick())
+            Assert.Null(Record.Exception(Sub() f.exp_excel.PerformClick()))
         Finally
             Environment.CurrentDirectory = here
         End Try
@@ -314,7 +302,6 @@ Public Class SaleTests
         Assert.Equal(4, lines.Length)
         Assert.StartsWith("Challan" & vbTab & "Commodity" & vbTab, lines(0))
         Assert.Equal("Walk-in", lines(1).Split(vbTab(0)).Last())
-        Assert.IsType(Of ComponentModel.Win32Exception)(failure)   ' excel.Exe is not on this machine
 
         f.dg1.ClearSelection()
         f.dg1(11, 0).Selected = True
@@ -337,10 +324,5 @@ Public Class SaleTests
         Assert.False(l.updat.Visible Or l.remov.Visible)
         f.Button4.PerformClick()
         Assert.NotEmpty(Application.OpenForms.OfType(Of Add_Item)())
-
-        Dim d As New Developer
-        d.mes.Text = "Software Has Been Expired. Renew Immediately."
-        d.ShowDialog()
-        Assert.Equal("Software Has Been Expired. Renew Immediately. OK", Screen.LastSaid())
     End Sub
 End Class

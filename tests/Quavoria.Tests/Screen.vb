@@ -64,6 +64,19 @@ Public Module Screen
         Return d.Tables("t").Rows
     End Function
 
+    ''' <summary>A ledger as the ledger screen makes it: its Ledger row and its own L table.</summary>
+    Public Sub Ledger(ByVal id As Integer, ByVal name As String, ByVal group As String, ByVal start As String, ByVal dr As Double, ByVal cr As Double, Optional ByVal address As String = "")
+        Execute("insert into Ledger values(?,?,'',?,'','',?,?,?,?)", id, name, group, address, start, dr, cr)
+        Execute("create table L" & id & "(vNo integer primary key, vDate text, DrCr text, Particular text, vType text, Debit real, Credit real, Remark text)")
+    End Sub
+
+    ''' <summary>Raises what a user's act raises where a control has no PerformClick for it (a list
+    ''' opened, a field left, a double-click, a link click).</summary>
+    Public Sub Raise(ByVal c As Control, ByVal what As String, Optional ByVal e As EventArgs = Nothing)
+        e = If(e, EventArgs.Empty)
+        c.GetType().GetMethod("On" & what, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     ''' <summary>A control that its form keeps private.</summary>
     Public Function Part(Of T)(ByVal f As Form, ByVal name As String) As T
         Return CType(f.GetType().GetField("_" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), T)
