@@ -5,7 +5,9 @@ cd "$(dirname "$0")/.."
 dotnet build tests/Quavoria.Tests/Quavoria.Tests.vbproj -nologo -v q || exit 1
 packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 log=$(mktemp)
-export LANG=en_IN.UTF-8 MONO_IOMAP=all
+# A large nursery keeps the collector, and the finalizers it starts, from running mid-test: libgdiplus
+# is not thread-safe, and a font finalized while a screen draws corrupts the heap and hangs the run.
+export LANG=en_IN.UTF-8 MONO_IOMAP=all MONO_GC_PARAMS=nursery-size=512m
 xvfb-run -a mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
   tests/Quavoria.Tests/bin/Debug/net48/Quavoria.Tests.exe -noshadow -parallel none "$@" 2>&1 | tee "$log"
 status=${PIPESTATUS[0]}
