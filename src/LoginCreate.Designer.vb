@@ -162,7 +162,6 @@ Partial Class LoginCreate
         '
         'Button1
         '
-        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button1.Location = New System.Drawing.Point(96, 385)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(94, 23)

@@ -44,6 +44,6 @@ Public Class Opera_type
 
     Private Sub pictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pictureBox1.Click
         u1.Text = "admin"
-        pas.Text = "admin"
+        pas.Text = ""
     End Sub
 End Class

@@ -106,7 +106,6 @@ Partial Class login
     Me.pas.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
     Me.pas.Size = New System.Drawing.Size(205, 24)
     Me.pas.TabIndex = 3
-    Me.pas.Text = "dratetec"
     '
     'button2
     '

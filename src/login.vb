@@ -40,7 +40,7 @@ Public Class login
 
   Private Sub pictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pictureBox1.Click
     u1.Text = "dratetec"
-    pas.Text = "dratetec"
+    pas.Text = ""
   End Sub
 
   Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
@@ -50,7 +50,7 @@ Public Class login
 
   Private Sub u1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles u1.DoubleClick
     u1.Text = "dratetec"
-    pas.Text = "dratetec"
+    pas.Text = ""
   End Sub
 
   Private Sub u1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles u1.TextChanged

@@ -14,6 +14,23 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub TheSignInShortcutsFillTheUserNameButNoPassword()
+        Screen.Fresh()
+        Dim f As New login
+        f.Show()
+        Screen.Raise(Part(Of TextBox)(f, "u1"), "DoubleClick")
+        Assert.Equal({"dratetec", ""}, {Part(Of TextBox)(f, "u1").Text, Part(Of TextBox)(f, "pas").Text})
+        Screen.Raise(Part(Of PictureBox)(f, "pictureBox1"), "Click")
+        Assert.Equal("", Part(Of TextBox)(f, "pas").Text)
+        Dim o As New Opera_type
+        o.Show()
+        Screen.Raise(Part(Of PictureBox)(o, "pictureBox1"), "Click")
+        Assert.Equal({"admin", ""}, {o.u1.Text, o.pas.Text})
+        Part(Of Button)(o, "btn_Login").PerformClick()
+        Assert.Equal("Wrong User Id./Pasword.", Screen.LastSaid())
+    End Sub
+
+    <Fact>
     Public Sub ChangingThePasswordStoresTheNewOne()
         Screen.Fresh()
         uid = "dratetec"
@@ -60,6 +77,18 @@ Public Class LoginTests
         Assert.Equal("Successfully Created.", Screen.LastSaid())
         Dim row = Screen.Rows("select * from user_prinerel where userid=?", "ravi")(0)
         Assert.Equal({"ravi", "pw", "Ravi Kumar", "98300", "ravi@example.com"}, row.ItemArray.Take(5).Select(Function(v) v.ToString()).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub RegistrationResetClearsTheFieldsAndKeepsTheDialogOpen()
+        Screen.Fresh()
+        Dim f As New LoginCreate
+        AddHandler f.Shown, Sub()
+                                f.u1.Text = "ravi"
+                                f.Button1.PerformClick()
+                            End Sub
+        Assert.Equal(DialogResult.Yes, f.ShowDialog())
+        Assert.Equal("", f.u1.Text)
     End Sub
 
     <Fact>
