@@ -5,8 +5,8 @@ Public Class Purchase
     ''' </summary>
     Private i, r, pid, ur, pp3, qt As Integer
     ''' <summary>
-    ''' qtyModify holds the quantity a grid row had when it was loaded, so a later modify can post
-    ''' only the difference to stock.
+    ''' qtyModify holds the quantity a grid row had when it was loaded (or last modified to), so a
+    ''' later modify finds that line and posts only the difference to stock.
     ''' </summary>
     Private par, mt, rema, st, ss, qtyModify As String
     Dim lds As DataSet
@@ -55,8 +55,8 @@ Public Class Purchase
     ''' </summary>
     Private Sub purchase_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim pp As Integer = 1
-        ' Starting at zero means a modify before any grid row is picked subtracts nothing from
-        ' stock.
+        ' Starting at zero means a modify before any grid row is picked finds only lines of
+        ' quantity 0.
         qtyModify = 0
         Try
             Dim i, pid As Integer
@@ -133,20 +133,21 @@ Public Class Purchase
                            MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Sub
             End If
-            If MessageBox.Show("Confirm Deletion. yes/no. Data will not be recover after deletion.", "Delete", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+            If MessageBox.Show("Confirm Deletion. yes/no. Data will not be recover after deletion.", "Delete", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                 Exit Sub
             End If
-            ' Lines are matched by item name within an inward, so one name is expected to appear
-            ' at most once per inward.
-            st = "delete from  Purchase_Item where Item_Name=? and Purchase_Id=?"
+            ' A line is matched by item name and quantity within an inward, since one item may
+            ' have several lines; stock gives back the quantity of each line deleted.
+            st = "delete from  Purchase_Item where Item_Name=? and Purchase_Id=? and Quantity=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Item_Name", mat.Text)
             cmd.Parameters.AddWithValue("@Purchase_Id", CDbl(ino.Text))
-            cmd.ExecuteNonQuery()
+            cmd.Parameters.AddWithValue("@Quantity", CDbl(qnt.Text))
+            Dim lines As Integer = cmd.ExecuteNonQuery()
 
             ' sqnt must hold the stock figure loaded for this item, for example 25 on hand minus a
             ' line of 5 writes 20.
-            sqnt.Text = Val(sqnt.Text) - Val(qnt.Text)
+            sqnt.Text = Val(sqnt.Text) - lines * Val(qnt.Text)
             st = "Update Stock set Quantity=? where Item_Name=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Quantity", CDbl(sqnt.Text))
@@ -235,10 +236,10 @@ Public Class Purchase
                 Dim qt As Double
                 sqnt.Text = qnt.Text
                 mt = "Enter Re-Order level of the new item '" + smat.Text + "'"
-                ' The reorder level comes from an InputBox. Non-numeric input or Cancel, which
-                ' returns an empty string, throws on conversion to Double after the item line has
-                ' already been inserted.
-                qt = InputBox(mt, "", "0")
+                ' The reorder level comes from an InputBox. The item line is already inserted, so
+                ' Cancel (an empty string) or non-numeric input gives a level of 0 and the Stock
+                ' row is still made.
+                qt = Val(InputBox(mt, "", "0"))
                 ' Stock columns are item, unit, quantity, reorder level and a fixed 0.
                 st = "insert into Stock values(?,?,?,?,0)"
                 cmd = New OleDb.OleDbCommand(st, cn)
@@ -411,7 +412,7 @@ Public Class Purchase
 
     ''' <summary>
     ''' Only inwards whose status column (index 9) is "yes" can be printed. Any error, including a
-    ''' non-numeric inward number, is silently ignored.
+    ''' non-numeric inward number, is shown.
     ''' </summary>
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         Try
@@ -434,6 +435,7 @@ Public Class Purchase
             End If
 
         Catch ex As Exception
+            MsgBox("Improper Data" + ex.ToString)
         End Try
     End Sub
 
@@ -573,10 +575,11 @@ Public Class Purchase
                     End If
                 End If
                 ' Columns 10 to 13 are the approval date, time, approver and reason, matching the
-                ' approval updates.
+                ' approval updates. Once an approver has signed in (panApp enabled), appBy keeps
+                ' that approver's name, which the approval updates record.
                 appDat.Text = ds.Tables("Purchase_Master").Rows(0)(10).ToString
                 appTim.Text = ds.Tables("Purchase_Master").Rows(0)(11).ToString
-                appBy.Text = ds.Tables("Purchase_Master").Rows(0)(12).ToString
+                If Not panApp.Enabled Then appBy.Text = ds.Tables("Purchase_Master").Rows(0)(12).ToString
                 appRea.Text = ds.Tables("Purchase_Master").Rows(0)(13).ToString
 
                 Dim ds1 As New DataSet
@@ -658,7 +661,7 @@ Public Class Purchase
 
             cn.Open()
             amt.Text = Format(qnt.Text * rat.Text, "0.00")
-            st = "update Purchase_Item set Quantity=?,Unit_Rate=?,Amount=? ,Item_Rema=? where Purchase_Id=? and item_Name=?"
+            st = "update Purchase_Item set Quantity=?,Unit_Rate=?,Amount=? ,Item_Rema=? where Purchase_Id=? and item_Name=? and Quantity=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Quantity", CDbl(qnt.Text))
             cmd.Parameters.AddWithValue("@Unit_Rate", CDbl(rat.Text))
@@ -666,10 +669,13 @@ Public Class Purchase
             cmd.Parameters.AddWithValue("@Item_Rema", iRem.Text)
             cmd.Parameters.AddWithValue("@Purchase_Id", CDbl(ino.Text))
             cmd.Parameters.AddWithValue("@Item_Name", mat.Text)
-            cmd.ExecuteNonQuery()
-            ' New stock equals stock plus the new quantity minus the old one, for example 50 + 12
-            ' - 10 = 52.
-            sqnt.Text = Val(sqnt.Text) + Val(qnt.Text) - qtyModify
+            cmd.Parameters.AddWithValue("@Old_Quantity", CDbl(qtyModify))
+            Dim lines As Integer = cmd.ExecuteNonQuery()
+            ' New stock equals stock plus the new quantity minus the old one for each line
+            ' changed, for example 50 + 12 - 10 = 52. The new quantity is then the line's old one
+            ' for a further modify.
+            sqnt.Text = Val(sqnt.Text) + lines * (Val(qnt.Text) - Val(qtyModify))
+            qtyModify = qnt.Text
             st = "Update Stock set Quantity=? where Item_Name=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("@Quantity", CDbl(sqnt.Text))
@@ -738,7 +744,7 @@ Public Class Purchase
                            MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
                 Exit Sub
             End If
-            If MessageBox.Show("Confirm Deletion. yes/no. Data will not be recover after deletion.", "Delete", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+            If MessageBox.Show("Confirm Deletion. yes/no. Data will not be recover after deletion.", "Delete", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                 Exit Sub
             End If
             lds = New DataSet
@@ -818,7 +824,7 @@ Public Class Purchase
                 MsgBox("Empty Data")
                 Exit Sub
             Else
-                If MessageBox.Show("Confirm Approval. yes/no.", "Approval", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+                If MessageBox.Show("Confirm Approval. yes/no.", "Approval", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                     Exit Sub
                 End If
                 lds = New DataSet
@@ -873,7 +879,7 @@ Public Class Purchase
                 MsgBox("Empty Data")
                 Exit Sub
             End If
-            If MessageBox.Show("Confirm rejection. yes/no. ", "Rejection", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+            If MessageBox.Show("Confirm rejection. yes/no. ", "Rejection", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                 Exit Sub
             End If
             lds = New DataSet
@@ -970,7 +976,7 @@ Public Class Purchase
                 MsgBox("Empty Data")
                 Exit Sub
             Else
-                If MessageBox.Show("Confirm Approval for Update. yes/no.", "Approval", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.No Then
+                If MessageBox.Show("Confirm Approval for Update. yes/no.", "Approval", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then
                     Exit Sub
                 End If
                 lds = New DataSet
@@ -1001,7 +1007,7 @@ Public Class Purchase
                 r = cmd.ExecuteNonQuery()
                 If (r <> 0) Then
                     MsgBox("Successfully Update")
-                    appStat.Text = " Approved."
+                    appStat.Text = " Not Approved."
                 End If
             End If
         Catch ex As Exception

@@ -51,6 +51,7 @@ Public Class PurchaseTests
         Screen.Fresh()
         Screen.Execute("insert into Item values('Rice','Kg',40)")
         Screen.Execute("insert into Item values('Dal','Kg',90)")
+        Screen.Execute("insert into Item values('Salt','Kg',20)")
         Screen.Execute("insert into Stock values('Rice','Kg',20,5,0)")
         Dim f As New Purchase
         f.Show()
@@ -78,6 +79,11 @@ Public Class PurchaseTests
         Assert.Equal("No. of Item=2", f.icount.Text)
         Assert.Equal("Total Quantity=15", f.totq.Text)
         Assert.Equal("Total Amount=962.5", f.tota.Text)
+        Pick(f.mat, "Salt")
+        f.qnt.Text = "4"
+        Screen.Answer = DialogResult.Cancel ' the reorder level box cancelled: the line is kept, so is its stock
+        f.btnsave.PerformClick()
+        Assert.Equal(4.0, StockOf("Salt"))
     End Sub
 
     <Fact>
@@ -98,12 +104,38 @@ Public Class PurchaseTests
         Assert.Equal(320.0, CDbl(Screen.Rows("select Amount from Purchase_Item where Item_Name='Rice'")(0)(0)))
         DoubleClick(f.dg1, 1, 1)
         Assert.Equal("Dal", f.mat.Text)
+        Screen.Answer = DialogResult.Cancel
+        f.dele_item.PerformClick()
+        Assert.Equal(12.0, StockOf("Dal"))
+        Assert.Equal(1, Screen.Rows("select * from Purchase_Item where Item_Name='Dal'").Count)
+        Screen.Answer = DialogResult.Yes
         f.dele_item.PerformClick()
         Assert.Equal(10.0, StockOf("Dal"))
         Assert.Equal(0, Screen.Rows("select * from Purchase_Item where Item_Name='Dal'").Count)
         Assert.Equal("No. of Item=1", f.icount.Text)
         f.dele_item.PerformClick()
         Assert.Equal("Data was not Furnished", Screen.LastSaid())
+    End Sub
+
+    <Fact>
+    Public Sub AnItemOnTwoLinesChangesOneLineAtATime()
+        Screen.Fresh()
+        Screen.Execute("insert into Stock values('Rice','Kg',25,5,0)")
+        Inward(1, "01-03-2026", "Sen Traders", "no", "Rice", 5, 40, "Rice", 3, 40)
+        Dim f As New Purchase
+        f.Show()
+        Pick(f.ino, "1", False)
+        DoubleClick(f.dg1, 1, 1)
+        f.qnt.Text = "4"
+        f.iModify.PerformClick()
+        f.qnt.Text = "6"
+        f.iModify.PerformClick()
+        Assert.Equal(28.0, StockOf("Rice"))
+        Dim qty = Function() Screen.Rows("select Quantity from Purchase_Item order by Quantity").Cast(Of DataRow)().Select(Function(d) CDbl(d(0))).ToArray()
+        Assert.Equal({5.0, 6.0}, qty())
+        f.dele_item.PerformClick()
+        Assert.Equal(22.0, StockOf("Rice"))
+        Assert.Equal({5.0}, qty())
     End Sub
 
     <Fact>
@@ -170,16 +202,22 @@ Public Class PurchaseTests
         Assert.False(f.panApp.Enabled)
         ' What a good sign-in does (its passwords are not known here): the panel opens, appBy named.
         f.panApp.Enabled = True
+        f.appBy.Text = "Ravi Sen"
         Pick(f.ino, "1", False)
+        Assert.Equal("Ravi Sen", f.appBy.Text)
         f.appTim.Text = ""
         f.approve.PerformClick()
         Assert.Equal("Empty Data", Screen.LastSaid())
         f.appTim.Text = "10:30"
-        f.appBy.Text = "Ravi Sen"
         f.appRea.Text = "checked"
         Dim status = Function() Screen.Rows("select approve, approve_by from Purchase_Master where Purchase_Id=1")(0)(0).ToString()
         f.appUpdate.PerformClick()
         Assert.Equal("This is not Approved Requisition. Status :no", Screen.LastSaid())
+        Screen.Answer = DialogResult.Cancel
+        f.approve.PerformClick()
+        f.Button7.PerformClick()
+        Assert.Equal("no", status())
+        Screen.Answer = DialogResult.Yes
         f.approve.PerformClick()
         Assert.Equal("yes", status())
         Assert.Equal("Ravi Sen", Screen.Rows("select approve_by from Purchase_Master where Purchase_Id=1")(0)(0))
@@ -188,6 +226,10 @@ Public Class PurchaseTests
         f.Button7.PerformClick()
         Assert.Equal("Already Approved.", Screen.LastSaid())
         Assert.Equal("yes", status())
+        Screen.Answer = DialogResult.Cancel
+        f.appUpdate.PerformClick()
+        Assert.Equal("yes", status())
+        Screen.Answer = DialogResult.Yes
         f.appUpdate.PerformClick()
         Assert.Equal("no", status())
         f.Button7.PerformClick()
@@ -209,6 +251,11 @@ Public Class PurchaseTests
         f.dele_inward.PerformClick()
         Assert.Equal("Approved Requisition Can Not Be Deleted/Modified.", Screen.LastSaid())
         f.ino.Text = "1"
+        Screen.Answer = DialogResult.Cancel
+        f.dele_inward.PerformClick()
+        Assert.Equal(30.0, StockOf("Rice"))
+        Assert.Equal(1, Screen.Rows("select * from Purchase_Item where Purchase_Id=1").Count)
+        Screen.Answer = DialogResult.Yes
         f.dele_inward.PerformClick()
         Assert.Equal("Deletion Completed.", Screen.LastSaid())
         Assert.Equal(25.0, StockOf("Rice"))
@@ -256,6 +303,7 @@ Public Class PurchaseTests
         f.Button2.PerformClick()
         Dim rates = Screen.Rows("select Unit_Rate from Purchase_Item order by Purchase_Id, Item_Name")
         Assert.Equal({95.0, 40.0, 42.0}, rates.Cast(Of DataRow)().Select(Function(d) CDbl(d(0))).ToArray())
+        Assert.Equal(190.0, CDbl(Screen.Rows("select Amount from Purchase_Item where Item_Name='Dal'")(0)(0)))
         Assert.Equal(" Remarks ", f.dg1.Columns(6).HeaderText)
     End Sub
 
@@ -272,6 +320,11 @@ Public Class PurchaseTests
         f.tally_price.PerformClick()
         Dim seen = f.dg1.Rows.Cast(Of DataGridViewRow)().Where(Function(w) Not w.IsNewRow)
         Assert.Equal({"Sen Traders 40", "Das & Co 42"}, seen.Select(Function(w) w.Cells(0).Value & " " & w.Cells(5).Value).ToArray())
+        DoubleClick(f.dg1, 1, 5)
+        Assert.Equal("42", f.txtupdate.Text)
+        f.txtupdate.Text = "44"
+        f.Button2.PerformClick()
+        Assert.Equal(44.0, CDbl(Screen.Rows("select Unit_Rate from Purchase_Item where Purchase_Id=2")(0)(0)))
         f.txtpar.Text = "Salt"
         f.tally_price.PerformClick()
         Assert.Equal("No Data Found.", Screen.LastSaid())
