@@ -30,6 +30,7 @@ Public Class Edit
             Next
 
         Catch ex As Exception
+            MsgBox("Data Error" + ex.ToString)
         Finally
             ' Fill opens a closed connection and closes it itself, and this also leaves cn closed
             ' after a failure.
@@ -48,11 +49,12 @@ Public Class Edit
                 Exit Sub
             End If
 
-            ' OleDb binds ? placeholders by position, so the three AddWithValue calls must stay in
-            ' this order. Every Purchase_Item row with this purchase id and item name gets the new
-            ' rate.
-            st = "Update Purchase_Item set Unit_Rate=?  where Purchase_Id=? and item_name=? "
+            ' OleDb binds ? placeholders by position, so the AddWithValue calls must stay in this
+            ' order. Every Purchase_Item row with this purchase id and item name gets the new
+            ' rate, and its amount follows as quantity times that rate.
+            st = "Update Purchase_Item set Unit_Rate=?, Amount=Quantity*?  where Purchase_Id=? and item_name=? "
             cmd = New OleDb.OleDbCommand(st, cn)
+            cmd.Parameters.AddWithValue("?", txtupdate.Text.Trim)
             cmd.Parameters.AddWithValue("?", txtupdate.Text.Trim)
             cmd.Parameters.AddWithValue("?", pid)
             cmd.Parameters.AddWithValue("?", ina)
@@ -94,13 +96,16 @@ Public Class Edit
                 Exit Sub
             End If
 
-            ' Cells 4, 0 and 1 are read by position and assume the Purchase_Item column layout. A
-            ' DBNull cell throws here, and the empty Catch keeps the earlier pid and ina.
-            txtupdate.Text = dg1.Rows(e.RowIndex).Cells(4).Value
-            pid = dg1.Rows(e.RowIndex).Cells(0).Value
-            ina = dg1.Rows(e.RowIndex).Cells(1).Value
+            ' Cells are read by column name, since the grid holds either Purchase_Item rows or the
+            ' tally rows, whose columns are in another order. A DBNull cell throws here, and the
+            ' Catch clears pid and ina, so Update asks for a fresh double-click.
+            txtupdate.Text = dg1.Rows(e.RowIndex).Cells("Unit_Rate").Value
+            pid = dg1.Rows(e.RowIndex).Cells("Purchase_Id").Value
+            ina = dg1.Rows(e.RowIndex).Cells("Item_Name").Value
 
         Catch ex As Exception
+            pid = ""
+            ina = ""
         Finally
 
         End Try
