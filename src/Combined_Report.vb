@@ -168,11 +168,10 @@ Public Class Combined_Report
             a = adp.Fill(ds10, "pur")
             dg1.DataSource = ds10
             dg1.DataMember = "pur"
+            ' With no inward rows the totals below come out 0, and the issue and stock parts
+            ' still load.
             If a = 0 Then
                 MsgBox("Data not available from Inward.")
-                ' Returning here skips the issue and stock queries, so the issue grid, its totals
-                ' and the stock box keep what the previous Show left.
-                Exit Sub
             End If
             c = 0
             d = 0
@@ -205,6 +204,8 @@ Public Class Combined_Report
             dg2.DataMember = "Issue"
             If b = 0 Then
                 MsgBox("Data not available from Issue.")
+                icount1.Text = "No. of Item=0"
+                totq1.Text = "Total Quantity=0"
             Else
                 ' d is reused for the issue quantity; the amount total was already written to
                 ' tota.

@@ -456,16 +456,18 @@ Public Class Issue
             If result <> Windows.Forms.DialogResult.Yes Then
                 Exit Sub
             End If
-            ' This removes every row of this item on the chit, not just one.
-            st = "delete from  issue_Item where Parti=? and Issue_Id=?"
+            ' A row is matched by item and quantity, since one item may be on several rows of
+            ' the chit.
+            st = "delete from  issue_Item where Parti=? and Issue_Id=? and Quantity=?"
 
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", txtpar1.Text)
             cmd.Parameters.AddWithValue("?", Val(cno.Text))
-            cmd.ExecuteNonQuery()
-            ' The removed quantity is added back to the shown stock and written as the new total.
-            ' With 7 on hand and 5 removed, stock becomes 12.
-            txtqty.Text = Val(txtqty.Text) + Val(txtq1.Text)
+            cmd.Parameters.AddWithValue("?", Val(txtq1.Text))
+            Dim rows As Integer = cmd.ExecuteNonQuery()
+            ' The removed quantity of each row deleted is added back to the shown stock and
+            ' written as the new total. With 7 on hand and 5 removed, stock becomes 12.
+            txtqty.Text = Val(txtqty.Text) + rows * Val(txtq1.Text)
             st = "Update Stock set Quantity=? where Item_Name=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", Val(txtqty.Text))
@@ -530,18 +532,25 @@ Public Class Issue
     Private Sub modify_item_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles modify_item.Click
         Try
             cn.Open()
-            ' The item is matched by name within the chit, so all rows of that item on the chit
-            ' get the new quantity.
-            st = "update issue_Item set Quantity=?,iRemark=? where issue_Id=? and Parti=?"
+            ' As in save, a change that would take stock below zero is refused.
+            If Val(txtqty.Text) - Val(txtq1.Text) + Val(qtyModify) < 0 Then
+                MsgBox(" Out of Stock. ")
+                Exit Sub
+            End If
+            ' The row is matched by item and its old quantity, since one item may be on several
+            ' rows of the chit.
+            st = "update issue_Item set Quantity=?,iRemark=? where issue_Id=? and Parti=? and Quantity=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", Val(txtq1.Text))
             cmd.Parameters.AddWithValue("?", txtrem.Text)
             cmd.Parameters.AddWithValue("?", Val(cno.Text))
             cmd.Parameters.AddWithValue("?", txtpar1.Text)
-            cmd.ExecuteNonQuery()
-            ' Stock is on hand minus new plus old. The string qtyModify adds as a number. With 40
-            ' on hand, 10 originally and 15 now, stock becomes 35.
-            txtqty.Text = Val(txtqty.Text) - Val(txtq1.Text) + 0 + qtyModify
+            cmd.Parameters.AddWithValue("?", Val(qtyModify))
+            Dim rows As Integer = cmd.ExecuteNonQuery()
+            ' Stock is on hand minus new plus old for each row changed. With 40 on hand, 10
+            ' originally and 15 now, stock becomes 35. The new quantity is then the row's old one.
+            txtqty.Text = Val(txtqty.Text) - rows * (Val(txtq1.Text) - Val(qtyModify))
+            qtyModify = txtq1.Text
             st = "Update Stock set Quantity=? where Item_Name=?"
             cmd = New OleDb.OleDbCommand(st, cn)
             cmd.Parameters.AddWithValue("?", Val(txtqty.Text))

@@ -104,6 +104,29 @@ Public Class IssueTests
     End Sub
 
     <Fact>
+    Public Sub AnItemOnTwoLinesChangesOneLineAtATime()
+        Stocked()
+        Dim f = Chit()
+        Add(f, "Apple", "2")
+        Raise(f.dg1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 2))
+        f.txtq1.Text = "4"
+        f.modify_item.PerformClick()
+        f.txtq1.Text = "6"
+        f.modify_item.PerformClick()
+        Assert.Equal(1.0, Stock("Apple"))
+        Dim qty = Function() Screen.Rows("select Quantity from Issue_Item where Parti='Apple' order by Quantity").Cast(Of DataRow)().Select(Function(d) CDbl(d(0))).ToArray()
+        Assert.Equal({5.0, 6.0}, qty())
+        f.txtq1.Text = "8"
+        f.modify_item.PerformClick()
+        Assert.Equal("Out of Stock.", Screen.LastSaid())
+        Assert.Equal(1.0, Stock("Apple"))
+        f.txtq1.Text = "6"
+        f.dele_item.PerformClick()
+        Assert.Equal(7.0, Stock("Apple"))
+        Assert.Equal({5.0}, qty())
+    End Sub
+
+    <Fact>
     Public Sub AnEarlierChitLoadsAndItsDeletionRestoresTheStock()
         Stocked()
         Chit().Close()
@@ -216,5 +239,13 @@ Public Class IssueTests
         Assert.Equal("No. of Item=2", f.icount1.Text)
         Assert.Equal("Total Quantity=9", f.totq1.Text)
         Assert.Equal("12", f.TXTRS1.Text)
+        f.txtpar1.SelectedItem = "Pear"
+        f.Button3.PerformClick()
+        Assert.Equal({"No. of Item=0", "No. of Item=1", "Total Quantity=8", "20"}, {f.icount.Text, f.icount1.Text, f.totq1.Text, f.TXTRS1.Text})
+        f.dtpfrom.Value = New Date(2026, 12, 2)
+        f.dtpto.Value = New Date(2026, 12, 9)
+        f.txtpar1.SelectedItem = "Apple"
+        f.Button3.PerformClick()
+        Assert.Equal({"No. of Item=1", "No. of Item=0", "Total Quantity=0"}, {f.icount.Text, f.icount1.Text, f.totq1.Text})
     End Sub
 End Class
