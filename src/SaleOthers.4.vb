@@ -227,15 +227,15 @@ Partial Public Class SaleOthers
             Dim l, w, lpp As Integer, r As Rectangle
             Dim top, left As Integer
             With PrintDocument1.DefaultPageSettings
-                l = 0
-                w = 0
-                top = 0 : left = 0
+                l = .Bounds.Height - .Margins.Top - .Margins.Bottom
+                w = .Bounds.Width - .Margins.Left - .Margins.Right
+                top = .Margins.Top : left = .Margins.Left
             End With
 
             lpp = Math.Round(l / 1)
             'Rectangle for printing page
 
-            r = New Rectangle(top, left, w, l)
+            r = New Rectangle(left, top, w, l)
             Dim stFmt As New StringFormat(StringFormatFlags.LineLimit)
 
             ' Compute the number of characters to be printed
@@ -246,8 +246,9 @@ Partial Public Class SaleOthers
             e.Graphics.MeasureString(Mid(TextToPrint, iPos + 1), aFont, New SizeF(w, l), stFmt, nChars, nLines)
 
             ' Draw the text
-            e.Graphics.DrawString(TextToPrint.Substring(iPos, nChars), New Font("Courier New", 8, FontStyle.Bold), _
+            e.Graphics.DrawString(TextToPrint.Substring(iPos, nChars), aFont, _
                Brushes.Black, r, stFmt)
+            aFont.Dispose() : stFmt.Dispose()
 
             ' Increase the value iPos to account for printed characters
             iPos += nChars
@@ -335,11 +336,11 @@ Partial Public Class SaleOthers
             cmd.Parameters.AddWithValue("?", TyNa.Text)
             cmd.Parameters.AddWithValue("?", tyg.Text)
             r = cmd.ExecuteNonQuery()
-            ' The ledger rows for vno are deleted even when no item row matched. A commodity with
+            ' The ledger rows for vno are deleted only when an item row matched. A commodity with
             ' no ledger (LedgerId 0) has no L table, so there is nothing to delete.
             Dim lid As Integer = LedgerId(comm.Text)
             ' The ledger table name is joined in as text because a parameter cannot name a table.
-            If lid <> 0 Then
+            If lid <> 0 And r <> 0 Then
                 st = "delete from L" & lid & " where vNo=?"
                 cmd = New OleDbCommand(st, cn)
                 cmd.Parameters.AddWithValue("?", vno.Text)

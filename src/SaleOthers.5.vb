@@ -251,19 +251,15 @@ Partial Public Class SaleOthers
                 MsgBox(" Empty Field Data.")
                 Exit Sub
             End If
-            ' An update is a delete followed by a reinsert keyed on Challan. Columns past the
-            ' eleventh return to the literal defaults until finalS writes them again.
-            st = "delete from SaleMaster where Challan=?"
-            cmd = New OleDbCommand(st, cn)
-            AddParams(cmd, cNo.Text)
-            cmd.ExecuteNonQuery()
-            st = "INSERT INTO SaleMaster VALUES(?,?,?,?,?,?,?,?,?,?,?,'',0,0,0,0,0,'',0,'',0)"
+            ' The memo row is updated in place, so a failing value leaves it as it was; the columns
+            ' past the eleventh keep what finalS last wrote.
+            st = "update SaleMaster set Challan_Date=?,Buyer=?,Address=?,Vehicle=?,Driver=?,vNo=?,OtherChargeAmt=?,NetAmount=?,OtherCharge=?,Ledger=? where Challan=?"
 
             cmd = New OleDbCommand(st, cn)
-            AddParams(cmd, cNo.Text, cdat.Text, cBuy.Text.Trim, cAdd.Text.Trim, tno.Text.Trim, crem.Text, vno.Text, _
-            OtherAmt1.Text, net.Text, OtherLess1.Text, lna.Text)
+            AddParams(cmd, cdat.Text, cBuy.Text.Trim, cAdd.Text.Trim, tno.Text.Trim, crem.Text, vno.Text, _
+            OtherAmt1.Text, fAmt.Text, OtherLess1.Text, lna.Text, cNo.Text)
 
-            cmd.ExecuteNonQuery()
+            If cmd.ExecuteNonQuery() = 0 Then MsgBox(" Invalid Challan Code.") : Exit Sub
             pur_gb1.Visible = True
             MsgBox(" Successfully Commodity Updated.")
         Catch ex As Exception
@@ -522,9 +518,8 @@ Partial Public Class SaleOthers
     End Sub
 
     Private Sub amt_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles amt.Leave
-        ' This overwrites net with the bare amount, dropping tax and premiums until netCalcu runs
-        ' again.
-        net.Text = amt.Text
+        ' The net follows the new amount with its tax, premiums and rebates.
+        netCalcu()
     End Sub
 
     Private Sub amt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles amt.TextChanged

@@ -154,6 +154,11 @@ Public Class SaleTests
         Assert.StartsWith("Shed Already Used.", Screen.LastSaid())
         Assert.Equal(3, Screen.Rows("select * from SaleItem where Challan=2").Count)
 
+        Screen.Ledger(3, "Egg", "Sales", "01-04-2025", 0, 0)   ' a ledger of the commodity with the memo's voucher
+        Screen.Execute("insert into L3 values(2,'20-01-2026','Cr','Ravi Traders','Sale Journal M.No-2',0,3000,'')")
+        f.TyNa.Text = "S9"   ' no such shed: nothing is deleted
+        f.delete_item.PerformClick()
+        Assert.Equal(1, Screen.Rows("select * from L3").Count)
         f.TyNa.Text = "S2"
         f.delete_item.PerformClick()
         Assert.Equal(0, Screen.Rows("select * from SaleItem where Challan=2 and ShedNo='S2'").Count)
@@ -164,11 +169,13 @@ Public Class SaleTests
     <Fact>
     Public Sub UpdatingAndFinalizingACashMemoPostsToCashOnce()
         Setup()
+        Screen.Execute("update SaleMaster set BankDetails='CHQ 12',FFA=3 where Challan=1")
         Dim f = Open(1)
         f.tno.Text = "OD-05-9999"
         f.updat.PerformClick()
         Assert.Equal("Successfully Commodity Updated.", Screen.LastSaid())
-        Assert.Equal("OD-05-9999", Screen.Rows("select Vehicle from SaleMaster where Challan=1")(0)(0))
+        Dim u = Screen.Rows("select Vehicle,NetAmount,BankDetails,FFA from SaleMaster where Challan=1")(0)
+        Assert.Equal({"OD-05-9999", "1500", "CHQ 12", "3"}, u.ItemArray.Select(Function(x) x.ToString()).ToArray())
 
         f.finalS.PerformClick()
         Assert.Equal("Successfully Ledger Saved.", Screen.LastSaid())
@@ -182,6 +189,23 @@ Public Class SaleTests
         Assert.Equal(1600.0, CDbl(cash(0)(0)))
         Dim m = Screen.Rows("select OtherChargeAmt,NetAmount,OtherCharge,Ledger from SaleMaster where Challan=1")(0)
         Assert.Equal({"100", "1600", "Loading", "Cash"}, m.ItemArray.Select(Function(x) x.ToString()).ToArray())
+
+        f.cNo.Text = "9" : f.cBuy.Text = "Walk-in"   ' a memo not saved: nothing to update
+        f.updat.PerformClick()
+        Assert.Equal("Invalid Challan Code.", Screen.LastSaid())
+        Assert.Equal(0, Screen.Rows("select * from SaleMaster where Challan=9").Count)
+    End Sub
+
+    <Fact>
+    Public Sub SaveMemoButtonOfTheHiddenPanelInsertsTheChallan()
+        Setup()
+        Dim f As New SaleOthers
+        f.Show()
+        f.cBuy.Text = "Ravi Traders" : f.tno.Text = "OD-07-1111"
+        Raise(f.SAVE, "Click")   ' its panel is never shown
+        Assert.Equal("Challan Saved.", Screen.LastSaid())
+        Dim m = Screen.Rows("select Buyer,Vehicle from SaleMaster where Challan=3")
+        Assert.Equal({"Ravi Traders", "OD-07-1111"}, m(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
     End Sub
 
     <Fact>
@@ -280,6 +304,21 @@ Public Class SaleTests
         Assert.Equal("1", f.co.Text)
         Dim total = f.dg1.Rows(f.dg1.Rows.Count - 2)   ' above the new-entry row
         Assert.Equal({"TOTAL =", "1300", "3300"}, {total.Cells(0).Value.ToString().Trim(), total.Cells(2).Value.ToString(), total.Cells(7).Value.ToString()})
+        Assert.Empty(Screen.Said)
+
+        ' a comma decimal separator and an opening balance with a fraction
+        Screen.Execute("update Ledger set OBDebit=1000.5 where Lid=2")
+        Dim here = Threading.Thread.CurrentThread.CurrentCulture
+        Dim comma = CType(here.Clone(), Globalization.CultureInfo)
+        comma.NumberFormat.NumberDecimalSeparator = "," : comma.NumberFormat.NumberGroupSeparator = "."
+        Threading.Thread.CurrentThread.CurrentCulture = comma
+        Try
+            f.Button11.PerformClick()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = here
+        End Try
+        r = Screen.Rows("select LedgerName,OB,SaleAmount,CB from LedgerBalTem")
+        Assert.Equal({"Ravi Traders", "1300.5", "3000", "3300.5"}, r(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
         Assert.Empty(Screen.Said)
     End Sub
 
