@@ -63,26 +63,28 @@ Public Class DayBook
                         ' A row with both sides nonzero is not copied. A row with both zero takes
                         ' this branch and is removed later by the zero-row delete.
                         If (type.ToLower <> "receipt" And type.ToLower <> "sale" And type.ToLower <> "purchase" And type.ToLower <> "payment") And Val(credit) = 0 Then
-                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & vno & ",?,?,?," & Debit & ",0)"
+                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & vno & ",?,?,?,?,0)"
                             cmd = New OleDb.OleDbCommand(st, cn)
                             cmd.Parameters.AddWithValue("?", vdate)
                             cmd.Parameters.AddWithValue("?", aname)
                             cmd.Parameters.AddWithValue("?", type)
+                            cmd.Parameters.AddWithValue("?", Val(Debit))
                             cmd.ExecuteNonQuery()
                         ElseIf (type.ToLower <> "receipt" And type.ToLower <> "sale" And type.ToLower <> "purchase" And type.ToLower <> "payment") And Val(Debit) = 0 Then
-                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & vno & ",?,?,?,0," & credit & ")"
+                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & vno & ",?,?,?,0,?)"
                             cmd = New OleDb.OleDbCommand(st, cn)
                             cmd.Parameters.AddWithValue("?", vdate)
                             cmd.Parameters.AddWithValue("?", aname)
                             cmd.Parameters.AddWithValue("?", type)
+                            cmd.Parameters.AddWithValue("?", Val(credit))
                             cmd.ExecuteNonQuery()
                         End If
                     Next
 
                 Catch ex As Exception
-
+                    MsgBox(ex.ToString)
                 End Try
-' A failure inside one ledger ends only that ledger. Rows it already inserted stay.
+' A failure inside one ledger ends only that ledger, with its message. Rows it already inserted stay.
 lk3:
             Next
             '*************************************************************************Print rice Sale INV*******************************************************
@@ -108,9 +110,9 @@ lk3:
 
                     Dim ds2 As New DataSet
                     Dim arrf2 As Integer
-                    ' The column positions used below rely on ii.* giving exactly 13 columns (0 to
-                    ' 12). Vehicle is then at 13, and the three charge name/amount pairs are at 14
-                    ' to 19. Adding a column to SaleItem shifts them all.
+                    ' The column positions used below rely on ii.* giving exactly 14 columns (0 to
+                    ' 13). Vehicle is then at 14, and the three charge name/amount pairs are at 15
+                    ' to 20. Adding a column to SaleItem shifts them all.
                     st = "select ii.*,mm.Vehicle,OtherCharge,OtherChargeAmt,OtherCharge2,OtherChargeAmt2,OtherCharge3,OtherChargeAmt3 from SaleMaster mm,SaleItem ii  where mm.Challan=ii.Challan and vNo=" & invno & " and Commodity=?"
                     adp = New OleDb.OleDbDataAdapter(st, cn)
                     adp.SelectCommand.Parameters.AddWithValue("?", commodity)
@@ -129,26 +131,27 @@ lk3:
                             Dim rate As String = ds2.Tables("INV").Rows(p).Item(5).ToString
                             Dim tcharge As String = ds2.Tables("INV").Rows(p).Item(11).ToString
                             Dim tcharge2 As String = ds2.Tables("INV").Rows(p).Item(12).ToString
-                            Dim vehicleno As String = ds2.Tables("INV").Rows(p).Item(13).ToString
+                            Dim vehicleno As String = ds2.Tables("INV").Rows(p).Item(14).ToString
                             ' For example, commodity RICE, column 12 "T1", vehicle "V9", column 0
                             ' "7", qty 50 and rate 2400 give "RICE,T1, V9, S.Inv=7, 50qtl. X
                             ' 2400".
                             descrip = commodity & "," & tcharge2 & ", " & vehicleno & veh & ", " & qty & "qtl. X " & rate
                             ' On a sale, each item's column 11 amount goes to Credit.
                             netamt = tcharge
-                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & invno & ",?,?,?,0," & netamt & ")"
+                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & invno & ",?,?,?,0,?)"
                             cmd = New OleDb.OleDbCommand(st, cn)
                             cmd.Parameters.AddWithValue("?", invdate)
                             cmd.Parameters.AddWithValue("?", descrip)
                             cmd.Parameters.AddWithValue("?", invtype)
+                            cmd.Parameters.AddWithValue("?", Val(netamt))
                             cmd.ExecuteNonQuery()
                         Next
                         ' The charge columns come from the master, so they are equal on every
                         ' joined row and are read from row 0 only. Each charge becomes its own
                         ' line only when its amount is nonzero. Each has its own Try, so one
                         ' failing insert does not stop the others.
-                        lname = ds2.Tables("INV").Rows(0).Item(14).ToString & ""
-                        amt = ds2.Tables("INV").Rows(0).Item(15).ToString & ""
+                        lname = ds2.Tables("INV").Rows(0).Item(15).ToString & ""
+                        amt = ds2.Tables("INV").Rows(0).Item(16).ToString & ""
                         If Val(amt) <> 0 Then
                             descrip = lname
                             netamt = amt
@@ -163,8 +166,8 @@ lk3:
 
                             End Try
                         End If
-                        lname = ds2.Tables("INV").Rows(0).Item(16).ToString & ""
-                        amt = ds2.Tables("INV").Rows(0).Item(17).ToString & ""
+                        lname = ds2.Tables("INV").Rows(0).Item(17).ToString & ""
+                        amt = ds2.Tables("INV").Rows(0).Item(18).ToString & ""
                         If Val(amt) <> 0 Then
                             descrip = lname
                             netamt = amt
@@ -180,8 +183,8 @@ lk3:
                             End Try
 
                         End If
-                        lname = ds2.Tables("INV").Rows(0).Item(18).ToString & ""
-                        amt = ds2.Tables("INV").Rows(0).Item(19).ToString & ""
+                        lname = ds2.Tables("INV").Rows(0).Item(19).ToString & ""
+                        amt = ds2.Tables("INV").Rows(0).Item(20).ToString & ""
                         If Val(amt) <> 0 Then
                             descrip = lname
                             netamt = amt
@@ -248,11 +251,12 @@ lk3:
                             netamt = tcharge
                             ' Purchase item lines and charges go to Debit, the opposite side from
                             ' sales.
-                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & invno & ",?,?,?," & netamt & ",0)"
+                            st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & invno & ",?,?,?,?,0)"
                             cmd = New OleDb.OleDbCommand(st, cn)
                             cmd.Parameters.AddWithValue("?", invdate)
                             cmd.Parameters.AddWithValue("?", descrip)
                             cmd.Parameters.AddWithValue("?", invtype)
+                            cmd.Parameters.AddWithValue("?", Val(netamt))
                             cmd.ExecuteNonQuery()
                         Next
                         lname = ds2.Tables("INV").Rows(0).Item(14).ToString & ""
@@ -323,6 +327,7 @@ lk3:
                     st = "select * from BonusSalaryItem where vNo=" & vno
                     adp = New OleDb.OleDbDataAdapter(st, cn)
                     Dim arj1 As Integer = adp.Fill(ds2, "INV")
+                    If arj1 = 0 Then Continue For
                     ' The employee name is column 4 of the first BonusSalaryItem row for the
                     ' voucher.
                     Dim empname As String = ds2.Tables("INV").Rows(0).Item(4).ToString

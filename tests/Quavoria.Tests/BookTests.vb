@@ -85,6 +85,7 @@ Public Class BookTests
     Public Sub DayBookShowsEveryLedgersEntriesOfThePeriod()
         Screen.Fresh()
         Accounts()
+        Screen.Execute("insert into L3 values(8,'07-03-2026','Dr','Cash','Journal',null,0,'')")   ' an entry with no amount
         Dim f As New DayBook
         f.Show()
         f.dp1.Value = New Date(2026, 3, 5)
@@ -117,5 +118,28 @@ Public Class BookTests
         f.dp2.Value = New Date(2026, 3, 8)
         f.print.PerformClick()
         Assert.Contains("Anil-Salary, Wages, Bonus & Advance", Report().Rows.Cast(Of DataRow)().Select(Function(x) x(2).ToString))
+    End Sub
+
+    <Fact>
+    Public Sub DayBookListsTheItemsAndChargesOfARiceSale()
+        Screen.Fresh()
+        Screen.Ledger(2, "RICE", "", "01-01-2026", 0, 0)
+        Post(1, "08-03-2026", 1, "Cash", 2, "RICE", "Sale Journal", 550)
+        Post(2, "09-03-2026", 1, "Cash", 2, "RICE", "Sale Journal", 300)
+        Dim memo = "insert into SaleMaster values(?,?,'Ravi','',?,'',?,?,0,'Loading','Cash','',0,0,0,0,0,'',0,'',0)"
+        Dim item = "insert into SaleItem values(?,'RICE',1,10,10,?,?,0,?,0,0,?,'Qtl','NA')"
+        Screen.Execute(memo, 7, "08-03-2026", "V1", 1, 50)
+        Screen.Execute(item, 7, 10, 100, "T1", DBNull.Value)   ' its amount left empty
+        Screen.Execute(item, 7, 40, 400, "T2", 400)
+        Screen.Execute(memo, 8, "09-03-2026", "V2", 2, 0)
+        Screen.Execute(item, 8, 30, 300, "T1", 300)
+        Dim f As New DayBook
+        f.Show()
+        f.dp1.Value = New Date(2026, 3, 8)
+        f.dp2.Value = New Date(2026, 3, 9)
+        f.print.PerformClick()
+        Assert.Empty(Screen.Said)
+        Assert.Equal({"1 RICE,Qtl, V1, S.Inv=7, 10qtl. X 40 400", "1 Loading 50", "2 RICE,Qtl, V2, S.Inv=8, 10qtl. X 30 300"},
+                     Report().Rows.Cast(Of DataRow)().Where(Function(x) CDbl(x(5)) <> 0).Select(Function(x) String.Join(" ", x(0), x(2), x(5))).ToArray())
     End Sub
 End Class
