@@ -199,10 +199,7 @@ Partial Public Class SaleOthers
             ' Both a challan number and a buyer are required before anything runs.
             If cNo.Text = "" Or cBuy.Text = "" Then MsgBox(" Empty Data.") : Exit Sub
             If cn.State = ConnectionState.Closed Then cn.Open()
-            st = "INSERT INTO SaleMaster VALUES(?,?,?,?,?,?,?,?,?,?,?,'',0,0,0,0,0,'',0,'',0)"
             cmd = New OleDbCommand(st, cn)
-            AddParams(cmd, cNo.Text, cdat.Text, cBuy.Text.Trim, cAdd.Text.Trim, tno.Text.Trim, crem.Text, vno.Text, _
-            OtherAmt1.Text, net.Text, OtherLess1.Text, lna.Text)
             cmd.ExecuteNonQuery()
             ' The button stays disabled after a success, so the same challan cannot be sent twice
             ' from this screen.

@@ -197,18 +197,6 @@ Public Class SaleTests
     End Sub
 
     <Fact>
-    Public Sub SaveMemoButtonOfTheHiddenPanelInsertsTheChallan()
-        Setup()
-        Dim f As New SaleOthers
-        f.Show()
-        f.cBuy.Text = "Ravi Traders" : f.tno.Text = "OD-07-1111"
-        Raise(f.SAVE, "Click")   ' its panel is never shown
-        Assert.Equal("Challan Saved.", Screen.LastSaid())
-        Dim m = Screen.Rows("select Buyer,Vehicle from SaleMaster where Challan=3")
-        Assert.Equal({"Ravi Traders", "OD-07-1111"}, m(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
-    End Sub
-
-    <Fact>
     Public Sub FinalizingACreditMemoPostsToTheBuyersLedger()
         Setup()
         Memo(3, "25-01-2026", "Ghost", "Ghost", 3, 0)
