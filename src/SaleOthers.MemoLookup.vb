@@ -5,7 +5,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class SaleOthers
     Inherits System.Windows.Forms.Form
 
-    Private Sub RiceSupply_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SaleOthers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The form is reset through new_inv_Click before the bank lists are filled, so those lists
         ' are loaded into a cleared form.
         new_inv_Click(sender, e)
@@ -83,7 +83,7 @@ Partial Public Class SaleOthers
                     adp = New OleDbDataAdapter(q, cn)
                     adp.SelectCommand.Parameters.AddWithValue("@Lname", lna.Text)
                     dslist = New DataSet
-                    ' This local r hides the form-level r, so the bank lookup leaves the shared
+                    ' This local r hides Module1's shared r, so the bank lookup leaves the shared
                     ' count alone.
                     Dim r As Integer = adp.Fill(dslist, "cha")
                     If r <> 0 Then
@@ -309,13 +309,6 @@ Partial Public Class SaleOthers
     End Sub
 
     ''' <summary>
-    ''' This overload runs the query with no parameters.
-    ''' </summary>
-    Sub showItem(ByVal ddd As String)
-        showItem(ddd, New Object() {})
-    End Sub
-
-    ''' <summary>
     ''' Values are bound in the order given, matching the ? marks from left to right. Every query
     ''' passed here must start with ii.* so that columns 4 and 11 are quantity and amount. It must
     ''' also return at least nine columns for the width settings. Any error is shown in a message
@@ -508,7 +501,6 @@ Partial Public Class SaleOthers
             cn.Close()
         End Try
         '*********************
-        Dim ds As New DataSet
         st = "select * from SalePrint"
         ' stPrint and Module1.Type are set before the report form is created.
         stPrint = st

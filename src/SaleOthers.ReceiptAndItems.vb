@@ -32,42 +32,42 @@ Partial Public Class SaleOthers
         st = "----------------------------------------^--"
         TextToPrint = TextToPrint & st & Environment.NewLine
         st = "select  * from SaleMaster mm where Challan=?"
-        ADP = New OleDbDataAdapter(st, cn)
-        ADP.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
-        Ds1 = New DataSet()
-        r = ADP.Fill(Ds1, "cha")
-        Dim invNo, buy, dis, add, ship As String
+        adp = New OleDbDataAdapter(st, cn)
+        adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+        ds1 = New DataSet()
+        r = adp.Fill(ds1, "cha")
+        Dim invNo, buy, address, vehicle, driver As String
         ' r is the row count from Fill; any nonzero count counts as True and only the first row is
         ' used. With no row the message shows and only the title lines stay in TextToPrint, while
         ' the shared fields keep their earlier values.
         If r Then
             ' Columns are read by position, so the SaleMaster column order must not change.
-            invNo = Val(Ds1.Tables("cha").Rows(0).Item(0).ToString)
-            mdate = Ds1.Tables("cha").Rows(0).Item(1).ToString
-            buy = Ds1.Tables("cha").Rows(0).Item(2).ToString
-            dis = Ds1.Tables("cha").Rows(0).Item(3).ToString
-            add = Ds1.Tables("cha").Rows(0).Item(4).ToString
-            ship = Ds1.Tables("cha").Rows(0).Item(5).ToString
-            totamt = Ds1.Tables("cha").Rows(0).Item(8).ToString
-            oi = Ds1.Tables("cha").Rows(0).Item(12).ToString
-            ff = Ds1.Tables("cha").Rows(0).Item(13).ToString
-            oiP = Ds1.Tables("cha").Rows(0).Item(14).ToString
-            oiR = Ds1.Tables("cha").Rows(0).Item(15).ToString
-            ffR = Ds1.Tables("cha").Rows(0).Item(16).ToString
-            OthAmt1 = Ds1.Tables("cha").Rows(0).Item(7).ToString
-            OthChar1 = Ds1.Tables("cha").Rows(0).Item(9).ToString
-            OthChar2 = Ds1.Tables("cha").Rows(0).Item(17).ToString
-            OthAmt2 = Ds1.Tables("cha").Rows(0).Item(18).ToString
-            OthChar3 = Ds1.Tables("cha").Rows(0).Item(19).ToString
-            OthAmt3 = Ds1.Tables("cha").Rows(0).Item(20).ToString
+            invNo = Val(ds1.Tables("cha").Rows(0).Item(0).ToString)
+            mdate = ds1.Tables("cha").Rows(0).Item(1).ToString
+            buy = ds1.Tables("cha").Rows(0).Item(2).ToString
+            address = ds1.Tables("cha").Rows(0).Item(3).ToString
+            vehicle = ds1.Tables("cha").Rows(0).Item(4).ToString
+            driver = ds1.Tables("cha").Rows(0).Item(5).ToString
+            totamt = ds1.Tables("cha").Rows(0).Item(8).ToString
+            oi = ds1.Tables("cha").Rows(0).Item(12).ToString
+            ff = ds1.Tables("cha").Rows(0).Item(13).ToString
+            oiP = ds1.Tables("cha").Rows(0).Item(14).ToString
+            oiR = ds1.Tables("cha").Rows(0).Item(15).ToString
+            ffR = ds1.Tables("cha").Rows(0).Item(16).ToString
+            OthAmt1 = ds1.Tables("cha").Rows(0).Item(7).ToString
+            OthChar1 = ds1.Tables("cha").Rows(0).Item(9).ToString
+            OthChar2 = ds1.Tables("cha").Rows(0).Item(17).ToString
+            OthAmt2 = ds1.Tables("cha").Rows(0).Item(18).ToString
+            OthChar3 = ds1.Tables("cha").Rows(0).Item(19).ToString
+            OthAmt3 = ds1.Tables("cha").Rows(0).Item(20).ToString
 
             st = "Tax Invoice No.: " & invNo & ",  Date: " & mdate
             TextToPrint = TextToPrint & st & Environment.NewLine & Environment.NewLine
             st = "Buyer Name: " & buy
             TextToPrint = TextToPrint & st & Environment.NewLine
-            st = "Address : " & dis
+            st = "Address : " & address
             TextToPrint = TextToPrint & st & Environment.NewLine
-            st = "Vehicle : " & add
+            st = "Vehicle : " & vehicle
             TextToPrint = TextToPrint & st & Environment.NewLine
 
         Else
@@ -90,32 +90,32 @@ Partial Public Class SaleOthers
     ''' loaded by PrintHeader.
     ''' </summary>
     Sub ItemsToBePrinted()
-        Dim gname, bg, kg, qt, ra, gs, st1, st2, lt, net, temp, nt As String
+        Dim gname, bg, kg, qt, ra, gs, st1, st2, lt, net, nt As String
         Dim tqt, tam, pp As Double
 
         Try
             st = "select  * from SaleItem  where Challan=?"
-            ADP = New OleDbDataAdapter(st, cn)
-            ADP.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
-            Ds1 = New DataSet()
-            r = ADP.Fill(Ds1, "cha")
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cNo.Text)
+            ds1 = New DataSet()
+            r = adp.Fill(ds1, "cha")
             tqt = 0 : tam = 0
             For i = 0 To r - 1
                 ' The column text is converted to Double implicitly. A non-numeric value throws,
                 ' and the Catch then drops the remaining items.
-                tqt = tqt + Ds1.Tables("cha").Rows(i).Item(4).ToString         'Quantal
-                tam = tam + Ds1.Tables("cha").Rows(i).Item(6).ToString         'Amt
-                gname = Ds1.Tables("cha").Rows(i).Item(1).ToString.Trim        'Goods Name
-                bg = Ds1.Tables("cha").Rows(i).Item(2).ToString.Trim           'Bags
-                kg = Ds1.Tables("cha").Rows(i).Item(3).ToString.Trim           'Kg
-                qt = Ds1.Tables("cha").Rows(i).Item(4).ToString.Trim           'Quantal
-                ra = Ds1.Tables("cha").Rows(i).Item(5).ToString.Trim           'Rate
-                gs = Ds1.Tables("cha").Rows(i).Item(6).ToString.Trim           'Amt
-                st1 = Ds1.Tables("cha").Rows(i).Item(7).ToString.Trim
-                st2 = Ds1.Tables("cha").Rows(i).Item(8).ToString.Trim
-                lt = Ds1.Tables("cha").Rows(i).Item(9).ToString.Trim
-                net = Ds1.Tables("cha").Rows(i).Item(10).ToString.Trim
-                nt = Ds1.Tables("cha").Rows(i).Item(12).ToString.Trim          'Narration
+                tqt = tqt + ds1.Tables("cha").Rows(i).Item(4).ToString         'Quantal
+                tam = tam + ds1.Tables("cha").Rows(i).Item(6).ToString         'Amt
+                gname = ds1.Tables("cha").Rows(i).Item(1).ToString.Trim        'Goods Name
+                bg = ds1.Tables("cha").Rows(i).Item(2).ToString.Trim           'Bags
+                kg = ds1.Tables("cha").Rows(i).Item(3).ToString.Trim           'Kg
+                qt = ds1.Tables("cha").Rows(i).Item(4).ToString.Trim           'Quantal
+                ra = ds1.Tables("cha").Rows(i).Item(5).ToString.Trim           'Rate
+                gs = ds1.Tables("cha").Rows(i).Item(6).ToString.Trim           'Amt
+                st1 = ds1.Tables("cha").Rows(i).Item(7).ToString.Trim
+                st2 = ds1.Tables("cha").Rows(i).Item(8).ToString.Trim
+                lt = ds1.Tables("cha").Rows(i).Item(9).ToString.Trim
+                net = ds1.Tables("cha").Rows(i).Item(10).ToString.Trim
+                nt = ds1.Tables("cha").Rows(i).Item(12).ToString.Trim          'Unit
                 pp = gs
                 qt = Format(Val(qt), "0.00") & " Qtl."
                 ' Format "0" rounds to a whole amount, e.g. 1234.56 gives "1235/-".
@@ -123,8 +123,6 @@ Partial Public Class SaleOthers
                 bg = bg & " Bags"
                 ra = "Rs." & ra & "/Qtl."
                 kg = kg & " Kg."
-                temp = New String(" "c, 25)
-                temp = gname
                 ' Names are padded with dashes to 25 characters but never cut, so a longer name
                 ' pushes the amount right.
                 st = gname.PadRight(25, "-") & gs
@@ -366,10 +364,10 @@ Partial Public Class SaleOthers
             End If
             If oper = "save" Then
                 st = "select * from stock" & chh & " where SDate=?"
-                ADP = New OleDbDataAdapter(st, cn)
-                ADP.SelectCommand.Parameters.AddWithValue("?", cdat.Text)
-                Ds1 = New DataSet()
-                r = ADP.Fill(Ds1, "cha")
+                adp = New OleDbDataAdapter(st, cn)
+                adp.SelectCommand.Parameters.AddWithValue("?", cdat.Text)
+                ds1 = New DataSet()
+                r = adp.Fill(ds1, "cha")
                 If r = 0 Then
                     st = "insert into stock" & chh & " values(?,0,0,?,0)"
                 Else
@@ -388,10 +386,10 @@ Partial Public Class SaleOthers
                 r = cmd.ExecuteNonQuery()
             ElseIf oper = "delete" Then
                 st = "select * from stock" & chh & " where SDate=?"
-                ADP = New OleDbDataAdapter(st, cn)
-                ADP.SelectCommand.Parameters.AddWithValue("?", cdat.Text)
-                Ds1 = New DataSet()
-                r = ADP.Fill(Ds1, "cha")
+                adp = New OleDbDataAdapter(st, cn)
+                adp.SelectCommand.Parameters.AddWithValue("?", cdat.Text)
+                ds1 = New DataSet()
+                r = adp.Fill(ds1, "cha")
                 If r <> 0 Then
                     st = "update stock" & chh & " set Delivered=Delivered-?  where cdate(SDate)=cdate(?)"
                     cmd = New OleDbCommand(st, cn)
@@ -411,12 +409,12 @@ Partial Public Class SaleOthers
         ' UNION removes duplicate names between past buyers and debtor ledgers; "order by 1" sorts
         ' on the single output column.
         st = "select distinct Buyer from SaleMaster union select Lname from Ledger where gname='Sundry Debtors' order by 1"
-        ADP = New OleDbDataAdapter(st, cn)
-        Ds1 = New DataSet()
-        r = ADP.Fill(Ds1, "cha")
+        adp = New OleDbDataAdapter(st, cn)
+        ds1 = New DataSet()
+        r = adp.Fill(ds1, "cha")
         cBuy.Items.Clear()
         For i = 0 To r - 1
-            cBuy.Items.Add(Ds1.Tables("cha").Rows(i).Item(0).ToString)
+            cBuy.Items.Add(ds1.Tables("cha").Rows(i).Item(0).ToString)
         Next
     End Sub
 
@@ -424,10 +422,10 @@ Partial Public Class SaleOthers
     Private Sub cBuy_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cBuy.SelectedIndexChanged
         Try
             st = "select * from Ledger where Lname=?"
-            ADP = New OleDbDataAdapter(st, cn)
-            ADP.SelectCommand.Parameters.AddWithValue("?", cBuy.Text)
-            Ds1 = New DataSet()
-            r = ADP.Fill(Ds1, "cha")
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", cBuy.Text)
+            ds1 = New DataSet()
+            r = adp.Fill(ds1, "cha")
             If r = 0 Then
                 MsgBox(" Invalid Buyer Data. Create its Ledger.")
                 cAdd.Text = ""
@@ -435,7 +433,7 @@ Partial Public Class SaleOthers
             End If
             ' The address comes from the Ledger column at position 6; buyers without a ledger
             ' clear it instead.
-            cAdd.Text = Ds1.Tables("cha").Rows(0).Item(6).ToString
+            cAdd.Text = ds1.Tables("cha").Rows(0).Item(6).ToString
         Catch ex As Exception
             MsgBox(ex.ToString)
         End Try
@@ -484,10 +482,10 @@ Partial Public Class SaleOthers
     Function LedgerId(ByVal ln As String) As Integer
         Try
             st = "select * from Ledger  where Lname=?"
-            ADP = New OleDbDataAdapter(st, cn)
-            ADP.SelectCommand.Parameters.AddWithValue("?", ln)
+            adp = New OleDbDataAdapter(st, cn)
+            adp.SelectCommand.Parameters.AddWithValue("?", ln)
             Dim ds2 As New DataSet
-            Dim rows As Integer = ADP.Fill(ds2, "cha")
+            Dim rows As Integer = adp.Fill(ds2, "cha")
             ' Returns column 0 of the first match. It returns 0 when no ledger matches, and also
             ' after an error, because Exit Function leaves the default 0.
             If rows Then
@@ -505,15 +503,14 @@ Partial Public Class SaleOthers
     Function VoucherNo() As Long
         Try
             Dim sql As String = "select max(vNo) from Voucher"
-            ADP = New OleDbDataAdapter(sql, cn)
+            adp = New OleDbDataAdapter(sql, cn)
             Dim ds2 As New DataSet
-            Dim rows As Integer = ADP.Fill(ds2, "cha")
+            adp.Fill(ds2, "cha")
 
             ' With no vouchers, max() is null and its text is empty, so numbering starts at 1.
             ' Otherwise it is the highest number plus 1; after an error it is 0.
             If ds2.Tables("cha").Rows(0).Item(0).ToString = "" Then Return 1
-            Dim temp As Long = ds2.Tables("cha").Rows(0).Item(0) + 1
-            Return temp
+            Return ds2.Tables("cha").Rows(0).Item(0) + 1
         Catch ex As Exception
             MsgBox("Not Created." & ex.ToString)
 

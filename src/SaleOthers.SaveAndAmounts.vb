@@ -203,11 +203,11 @@ Partial Public Class SaleOthers
             Exit Sub
         End If
         Try
-            Dim lid As Int32 = LedgerPresent(cBuy.Text)
+            Dim present As Int32 = LedgerPresent(cBuy.Text)
             ' A ledger must already exist only when neither rd11 nor rd22 is chosen. Cash and rd22
             ' sales skip this check.
             If rd11.Checked = False And rd22.Checked = False Then
-                If lid = 0 Then
+                If present = 0 Then
                     MsgBox("Buyer is New One. At first Create its Ledger.")
                     Exit Sub
                 End If
@@ -288,7 +288,7 @@ Partial Public Class SaleOthers
             cmd.ExecuteNonQuery()
             ut = 0
             If rd11.Checked = True Or rd22.Checked = True Then
-                ' For rd22 the posting ledger is whatever lna holds, since rd22_Click clears it
+                ' For rd22 the posting ledger is whatever lna holds, since rd22_Click1 clears it
                 ' and sets the buyer to "Direct Sale".
                 ut = LedgerId(lna.Text)
                 If ut = 0 Then

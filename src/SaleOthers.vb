@@ -1,5 +1,3 @@
-Imports VB = Microsoft.VisualBasic
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class SaleOthers
     Inherits System.Windows.Forms.Form
