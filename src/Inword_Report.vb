@@ -102,7 +102,7 @@ Public Class Inword_Report
         Try
             lds1 = New DataSet
             adp = New OleDb.OleDbDataAdapter(st, cn)
-            ' The table is filled as "Purchase_item" but bound and read under other casings.
+            ' The table is filled and read as "Purchase_item" but bound as "Purchase_Item".
             ' DataSet name lookup falls back to a case-insensitive match when only one table fits,
             ' so don't add a second table whose name differs only in case.
             r = adp.Fill(lds1, "Purchase_item")

@@ -54,8 +54,8 @@ Public Class Issue
 
             txtpar1.Focus()
         Catch ex As Exception
-            ' Any failure while loading lists, including a first run with empty tables, shows this
-            ' message. The Finally block still closes the connection.
+            ' Any failure while loading lists shows this message. The Finally block still closes
+            ' the connection.
             MsgBox(" Initial Entry. ")
 
         Finally

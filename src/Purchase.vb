@@ -1,7 +1,7 @@
 Public Class Purchase
     ''' <summary>
-    ''' i and r are shared counters; several handlers declare their own local r, so the field only
-    ''' carries results inside the approval and delete handlers.
+    ''' i is a shared loop counter and r a shared row count; several handlers declare their own local
+    ''' r, so the field carries only the counts of the handlers that do not.
     ''' </summary>
     Private i, r, pid, ur, pp3, qt As Integer
     ''' <summary>
@@ -39,12 +39,12 @@ Public Class Purchase
 
     End Sub
 
-    Private Sub txtpar1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mat.KeyDown
+    Private Sub mat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles mat.KeyDown
         If e.KeyCode = Keys.Enter Then uni.Focus()
     End Sub
 
 
-    Private Sub txtrem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles note.KeyDown
+    Private Sub note_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles note.KeyDown
         If e.KeyCode = Keys.Enter Then btnsave.Focus()
 
     End Sub
@@ -364,7 +364,7 @@ Public Class Purchase
     End Sub
 
 
-    Private Sub txtq1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles qnt.KeyDown
+    Private Sub qnt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles qnt.KeyDown
         If e.KeyCode = Keys.Enter Then rat.Focus()
     End Sub
 
@@ -405,7 +405,7 @@ Public Class Purchase
     End Sub
 
 
-    Private Sub txtur1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rat.KeyDown, amt.KeyDown
+    Private Sub rat_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles rat.KeyDown, amt.KeyDown
         If e.KeyCode = Keys.Enter Then note.Focus()
     End Sub
 
@@ -453,7 +453,7 @@ Public Class Purchase
             If sna.Text.Trim = "" Then
                 sna.Text = "NA"
             End If
-            ' Without a challan number, the number is stored as "*" (cda is a date picker, which takes no "*").
+            ' Without a challan or PO number, that number is stored as "*".
             If cno.Text.Trim = "" Then
                 cno.Text = "*"
             End If
@@ -610,7 +610,7 @@ Public Class Purchase
     ''' <summary>
     ''' Copies a grid row into the entry boxes so it can be modified or deleted.
     ''' </summary>
-    Private Sub dg1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg1.CellDoubleClick
+    Private Sub dg1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dg1.CellDoubleClick
         Dim ds As DataSet
         Try
 
