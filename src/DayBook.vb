@@ -126,7 +126,7 @@ lk3:
                         cmd.Parameters.AddWithValue("?", commodity)
                         cmd.ExecuteNonQuery()
                         For p = 0 To arrf2 - 1
-                            Dim veh As String = ", S.Inv=" & ds2.Tables("INV").Rows(p).Item(0).ToString
+                            Dim invRef As String = ", S.Inv=" & ds2.Tables("INV").Rows(p).Item(0).ToString
                             Dim qty As String = ds2.Tables("INV").Rows(p).Item(4).ToString
                             Dim rate As String = ds2.Tables("INV").Rows(p).Item(5).ToString
                             Dim tcharge As String = ds2.Tables("INV").Rows(p).Item(11).ToString
@@ -135,7 +135,7 @@ lk3:
                             ' For example, commodity RICE, column 12 "T1", vehicle "V9", column 0
                             ' "7", qty 50 and rate 2400 give "RICE,T1, V9, S.Inv=7, 50qtl. X
                             ' 2400".
-                            descrip = commodity & "," & tcharge2 & ", " & vehicleno & veh & ", " & qty & "qtl. X " & rate
+                            descrip = commodity & "," & tcharge2 & ", " & vehicleno & invRef & ", " & qty & "qtl. X " & rate
                             ' On a sale, each item's column 11 amount goes to Credit.
                             netamt = tcharge
                             st = "insert into LedgerPrint(vNo,vDate,Lname,vType,Debit,Credit) values(" & invno & ",?,?,?,0,?)"
@@ -241,13 +241,13 @@ lk3:
                         cmd.ExecuteNonQuery()
 
                         For p = 0 To arrf2 - 1
-                            Dim veh As String = ", P.Inv=" & ds2.Tables("INV").Rows(p).Item(0).ToString
+                            Dim invRef As String = ", P.Inv=" & ds2.Tables("INV").Rows(p).Item(0).ToString
                             Dim qty As String = ds2.Tables("INV").Rows(p).Item(4).ToString
                             Dim rate As String = ds2.Tables("INV").Rows(p).Item(5).ToString
                             Dim tcharge As String = ds2.Tables("INV").Rows(p).Item(11).ToString
                             Dim tcharge2 As String = ds2.Tables("INV").Rows(p).Item(12).ToString
                             Dim vehicleno As String = ds2.Tables("INV").Rows(p).Item(13).ToString
-                            descrip = commodity & "," & tcharge2 & ", " & vehicleno & veh & ", " & qty & "qtl. X " & rate
+                            descrip = commodity & "," & tcharge2 & ", " & vehicleno & invRef & ", " & qty & "qtl. X " & rate
                             netamt = tcharge
                             ' Purchase item lines and charges go to Debit, the opposite side from
                             ' sales.

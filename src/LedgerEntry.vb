@@ -92,7 +92,7 @@ Public Class LedgerEntry
     ''' to the day before dp1 (as SaleOthers' party-wise balance counts it); the closing balance adds
     ''' the period's entries. A debit balance is shown with Dr, a credit balance with Cr.
     ''' </summary>
-    Private Sub show_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showB.Click
+    Private Sub showB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles showB.Click
         Dim lid As Integer = LedgerNo(leg.Text.Trim)
         If lid = 0 Then
             MsgBox(leg.Text & " Invalid Ledger. Create New Ledger.")

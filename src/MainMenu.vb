@@ -132,8 +132,8 @@ Public Class MainMenu
 
     Private Sub ToolStripMenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
         Dim f As New BankDeposit
-        ' BankDeposit serves two menu entries. For a deposit, rd22 and the source bank panel are
-        ' hidden before the form is shown.
+        ' BankDeposit serves two menu entries. For a deposit, rd22 and the party panel
+        ' (PanelBankFrom) are hidden before the form is shown.
         f.rd22.Visible = False
         f.PanelBankFrom.Visible = False
         f.Show()

@@ -7,8 +7,8 @@
 Public Class PayToParty
 
     ''' <summary>
-    ''' MainMenu calls this before Show and Show runs it again, so it keeps what the menu has put
-    ''' in lna and lnagrp.
+    ''' MainMenu calls this before Show and Show runs it again. It refills only the bank list,
+    ''' keeping the bank already chosen, and leaves what the menu has put in lna and lnagrp.
     ''' </summary>
     Public Sub CommonExp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
