@@ -35,14 +35,14 @@ Namespace CrystalDecisions.Windows.Forms
     Public Class CrystalReportViewer
         Inherits System.Windows.Forms.UserControl
 
-        Private ReadOnly rows As New System.Windows.Forms.DataGridView
+        Private ReadOnly _grid As New System.Windows.Forms.DataGridView
         Private _source As Object
 
         Public Sub New()
-            rows.Dock = System.Windows.Forms.DockStyle.Fill
-            rows.ReadOnly = True
-            rows.AllowUserToAddRows = False
-            Controls.Add(rows)
+            _grid.Dock = System.Windows.Forms.DockStyle.Fill
+            _grid.ReadOnly = True
+            _grid.AllowUserToAddRows = False
+            Controls.Add(_grid)
         End Sub
 
         Public Property ActiveViewIndex As Integer
@@ -53,7 +53,7 @@ Namespace CrystalDecisions.Windows.Forms
         ''' <summary>The grid that shows the report's rows.</summary>
         Public ReadOnly Property Grid As System.Windows.Forms.DataGridView
             Get
-                Return rows
+                Return _grid
             End Get
         End Property
 
@@ -69,7 +69,7 @@ Namespace CrystalDecisions.Windows.Forms
 
         Public Sub RefreshReport()
             Dim report = TryCast(_source, CrystalDecisions.CrystalReports.Engine.ReportDocument)
-            rows.DataSource = If(report Is Nothing, Nothing, report.DataSource)
+            _grid.DataSource = If(report Is Nothing, Nothing, report.DataSource)
         End Sub
     End Class
 End Namespace

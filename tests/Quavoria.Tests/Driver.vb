@@ -1,4 +1,4 @@
-' Runs a screen in a process of its own, for the jobs that end the program
+' Runs a screen in a process of its own, for the screens that end the program
 ' (Environment.Exit): what its message boxes say goes to standard output.
 '  login user password ...: the pairs tried in turn on the sign-in screen.
 '  sale: a new memo of today saved on the egg sale screen.

@@ -1,4 +1,4 @@
-' The SaleOthers events that had no handler: reports, bank choice, other charges, less rate,
+' The SaleOthers events of reports, bank choice, other charges, less rate,
 ' bran figures, the grid's double-click and the other-charge ledger. Memos are written here
 ' (the expiry check in saveMaster stays in front of a memo saved on the screen).
 Public Class SaleEventTests

@@ -1,5 +1,5 @@
 ' The egg sale screen (SaleOthers). Memos are written here as rows (the memo's own save sits
-' behind the expiry check); every job after it runs through the screen.
+' behind the expiry check); everything after that runs through the screen.
 Public Class SaleTests
     ''' <summary>Cash (1, from the schema) and the buyer Ravi Traders (2) with their L tables, a
     ''' bank, three commodities; memo 1 a cash sale to Walk-in (no ledger), memo 2 a credit sale

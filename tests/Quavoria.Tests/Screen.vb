@@ -18,7 +18,7 @@ Public Module Screen
         System.IO.Directory.CreateDirectory(folder)
         If cn IsNot Nothing Then cn.Close()
         System.IO.File.Delete(System.IO.Path.Combine(folder, "prinerel_system.mdb"))
-        cn = Stand("OleDbConnection", "provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\prinerel_system.mdb")
+        cn = StandIn("OleDbConnection", "provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & folder & "\prinerel_system.mdb")
         Said.Clear()
         Answer = DialogResult.Yes
         If watcher Is Nothing Then
@@ -29,7 +29,7 @@ Public Module Screen
     End Sub
 
     ''' <summary>A new object of the program's own data classes (the test project sees the framework's too).</summary>
-    Private Function Stand(ByVal name As String, ParamArray args() As Object) As Object
+    Private Function StandIn(ByVal name As String, ParamArray args() As Object) As Object
         Return Activator.CreateInstance(GetType(login).Assembly.GetType("System.Data.OleDb." & name), args)
     End Function
 
@@ -42,7 +42,7 @@ Public Module Screen
     Public Sub Execute(ByVal sql As String, ParamArray values() As Object)
         cn.Open()
         Try
-            Dim c = Stand("OleDbCommand", sql, cn)
+            Dim c = StandIn("OleDbCommand", sql, cn)
             For Each v In values
                 c.Parameters.AddWithValue("?", v)
             Next
@@ -54,7 +54,7 @@ Public Module Screen
 
     ''' <summary>Reads rows of the data file.</summary>
     Public Function Rows(ByVal sql As String, ParamArray values() As Object) As DataRowCollection
-        Dim a = Stand("OleDbDataAdapter", sql, cn)
+        Dim a = StandIn("OleDbDataAdapter", sql, cn)
         For Each v In values
             a.SelectCommand.Parameters.AddWithValue("?", v)
         Next
@@ -84,9 +84,9 @@ Public Module Screen
 
     Private Sub CloseDialogs(ByVal sender As Object, ByVal e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not x.IsDisposed).ToList()
-            Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            If text Is Nothing And Not f.Modal Then Continue For
-            Dim what = If(text Is Nothing, String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(text.GetValue(f))).Trim()
+            Dim textField = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If textField Is Nothing And Not f.Modal Then Continue For
+            Dim what = If(textField Is Nothing, String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)), CStr(textField.GetValue(f))).Trim()
             Said.Add(what)
             If Echo Then Console.WriteLine(what)
             f.DialogResult = Answer
